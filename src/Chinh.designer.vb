@@ -63,6 +63,9 @@ Partial Class Chinh
         Me.NhậnDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.SaoLưuDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NhậnDữLiệuToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.KhaiThácDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ThoátToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.tieudebieu = New System.Windows.Forms.Label()
         Me.Lcoquan = New System.Windows.Forms.Label()
@@ -310,7 +313,7 @@ Partial Class Chinh
         '
         'HệThốngToolStripMenuItem
         '
-        Me.HệThốngToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NhậnDữLiệuToolStripMenuItem, Me.ToolStripSeparator2, Me.SaoLưuDữLiệuToolStripMenuItem})
+        Me.HệThốngToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NhậnDữLiệuToolStripMenuItem, Me.ToolStripSeparator2, Me.SaoLưuDữLiệuToolStripMenuItem, Me.NhậnDữLiệuToolStripMenuItem1, Me.KhaiThácDữLiệuToolStripMenuItem, Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem})
         Me.HệThốngToolStripMenuItem.Name = "HệThốngToolStripMenuItem"
         Me.HệThốngToolStripMenuItem.Size = New System.Drawing.Size(75, 24)
         Me.HệThốngToolStripMenuItem.Text = "Công cụ"
@@ -331,6 +334,24 @@ Partial Class Chinh
         Me.SaoLưuDữLiệuToolStripMenuItem.Name = "SaoLưuDữLiệuToolStripMenuItem"
         Me.SaoLưuDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
         Me.SaoLưuDữLiệuToolStripMenuItem.Text = "Sao lưu dữ liệu"
+        '
+        'NhậnDữLiệuToolStripMenuItem1
+        '
+        Me.NhậnDữLiệuToolStripMenuItem1.Name = "NhậnDữLiệuToolStripMenuItem1"
+        Me.NhậnDữLiệuToolStripMenuItem1.Size = New System.Drawing.Size(313, 26)
+        Me.NhậnDữLiệuToolStripMenuItem1.Text = "Nhận dữ liệu"
+        '
+        'KhaiThácDữLiệuToolStripMenuItem
+        '
+        Me.KhaiThácDữLiệuToolStripMenuItem.Name = "KhaiThácDữLiệuToolStripMenuItem"
+        Me.KhaiThácDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(313, 26)
+        Me.KhaiThácDữLiệuToolStripMenuItem.Text = "Khai thác dữ liệu"
+        '
+        'InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem
+        '
+        Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem.Name = "InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem"
+        Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem.Size = New System.Drawing.Size(313, 26)
+        Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem.Text = "In danh sách đơn vị có báo cáo"
         '
         'ThoátToolStripMenuItem
         '
@@ -412,6 +433,9 @@ Partial Class Chinh
     Friend WithEvents NhậnDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaoLưuDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NhậnDữLiệuToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KhaiThácDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Lky As System.Windows.Forms.Label
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácPhụLụcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -12,6 +12,7 @@ Public Class Chinh
         ' ShowDialog is modal, so the rest of Load waits until batdau is closed. The title is set
         ' first so it is already in place behind that dialog.
         batdau.ShowDialog()
+        Lky.Text = _tgthongke
     End Sub
 
     ''' <summary>
@@ -88,7 +89,7 @@ Public Class Chinh
         baocao.ShowDialog()
     End Sub
 
-    Private Sub InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem.Click
         donvibc.ShowDialog()
     End Sub
 
@@ -106,7 +107,7 @@ Public Class Chinh
         MsgBox("Đã thực hiện xong!")
     End Sub
 
-    Private Sub KhaiThácDữLiệuToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub KhaiThácDữLiệuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KhaiThácDữLiệuToolStripMenuItem.Click
         khaithac.ShowDialog()
     End Sub
 
@@ -114,7 +115,7 @@ Public Class Chinh
         saoluu.ShowDialog()
     End Sub
 
-    Private Sub KhaiThácDữLiệuToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
+    Private Sub KhaiThácDữLiệuToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles NhậnDữLiệuToolStripMenuItem1.Click
         nhandulieu.ShowDialog()
     End Sub
 
@@ -227,6 +228,7 @@ Public Class Chinh
         _lenh = "Lệnh tạm giam"
         _khonglenh = "QĐ không phê chuẩn Lệnh tạm giam"
         _masobieu = "Mẫu 05/TKLN"
+        plbaocao.FileName = "\jalmetec\pl03.rdlc"
         plbaocao.ShowDialog()
     End Sub
 

@@ -9,19 +9,19 @@ Public Class batdau
     Private Sub Btieptuc_Click(sender As Object, e As EventArgs) Handles Btieptuc.Click
         If tdenngay.Value.DayOfWeek <> DayOfWeek.Wednesday Then MsgBox("Xem lại ngày thống kê không phải thứ 4!") : Exit Sub
 
+        ' Picker Text follows CustomFormat "dd/MM/yyyy", the same format batdau_Load parses back
+        ' with ParseExact. The week's file below is named from the date chosen here.
+        _denngay = tdenngay.Text.Trim
+        _tungay = ttungay.Text.Trim
         ' The data file is named "jalmetec" plus the date's digits without slashes, then ".f" plus the
         ' unit code. For example, DD/MM/YYYY gives jalmetecDDMMYYYY.f plus _xdonvi.
         _fdata = _sdriver & "Data Source=" & _thumuc & "data\" + "jalmetec" + _denngay.Replace("/", "").Trim + ".f" & _xdonvi
         ' An existing week file is kept as it is. The template is copied only when the file is
         ' missing.
-        If Not File.Exists(_thumuc + "\data\" & "jalmetec" & _denngay.Replace("/", "").Trim & ".f" + _xdonvi) Then
+        If Not File.Exists(_thumuc + "data\" & "jalmetec" & _denngay.Replace("/", "").Trim & ".f" + _xdonvi) Then
             File.Copy(_thumuc + "chung\jalmetec.mdb", _thumuc + "data\" & "jalmetec" & _denngay.Replace("/", "").Trim + ".f" & _xdonvi)
         End If
 
-        ' Picker Text follows CustomFormat "dd/MM/yyyy", the same format batdau_Load parses back
-        ' with ParseExact.
-        _denngay = tdenngay.Text.Trim
-        _tungay = ttungay.Text.Trim
         _tgthongke = "Từ ngày " & _tungay & " đến ngày " & _denngay
         Dim sqld As String
         Dim cndiadanh As New OleDbConnection

@@ -342,31 +342,30 @@ Public Class fnhap03
         con = New OleDbConnection(_fdata)
         con.Open()
         Dim sql As String
-        ' The grid layout is taken as cell 0 = dv, cell 1 = dl, cells 2 to _sltruong+1 = C3 to
-        ' C(_sltruong+2), and id in cell _sltruong+2. Example: with _sltruong = 3, cells 2, 3 and
-        ' 4 go to C3, C4 and C5, and id is in cell 5.
-        Dim id As String = dr.Cells(_sltruong + 2).Value.ToString
+        ' The grid shows the table as loaded: cell 0 = id, cell 1 = dv, cell 2 = dl, and each cell
+        ' from 3 on is written to the column of its own name.
+        Dim id As String = dr.Cells(0).Value.ToString
         If Not id = Nothing Then
             sql = "update " & _bang & " set dv=?,dl=?"
             giatri.Add(_xdonvi)
-            giatri.Add(dr.Cells(1).Value.ToString)
-            For j As Integer = 3 To _sltruong + 2
-                sql = sql & ",C" & j.ToString & "=?"
-                giatri.Add(dr.Cells(j - 1).Value.ToString)
+            giatri.Add(dr.Cells(2).Value.ToString)
+            For j As Integer = 3 To dr.Cells.Count - 1
+                sql = sql & "," & dluoi.Columns(j).Name & "=?"
+                giatri.Add(dr.Cells(j).Value.ToString)
             Next
             sql = sql & " where id = ?"
             giatri.Add(id)
         Else
             sql = "insert into " & _bang & "(dv,dl"
-            For j As Integer = 3 To _sltruong + 2
-                sql = sql & ",C" & j.ToString
+            For j As Integer = 3 To dr.Cells.Count - 1
+                sql = sql & "," & dluoi.Columns(j).Name
             Next
             sql = sql & ") values (?,?"
-            giatri.Add(dr.Cells(0).Value.ToString)
             giatri.Add(dr.Cells(1).Value.ToString)
-            For j As Integer = 3 To _sltruong + 2
+            giatri.Add(dr.Cells(2).Value.ToString)
+            For j As Integer = 3 To dr.Cells.Count - 1
                 ' Empty grid cells are inserted as "0".
-                If dr.Cells(j - 1).Value.ToString = Nothing Then id = "0" Else id = dr.Cells(j - 1).Value.ToString
+                If dr.Cells(j).Value.ToString = Nothing Then id = "0" Else id = dr.Cells(j).Value.ToString
                 sql = sql & ",?"
                 giatri.Add(id)
             Next
@@ -404,8 +403,8 @@ Public Class fnhap03
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim dr As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
-        ' The id is read from the same cell position that Button2 uses.
-        Dim id As String = dr.Cells(_sltruong + 2).Value.ToString
+        ' The id is read from cell 0, as Button2 and Quay lại read it.
+        Dim id As String = dr.Cells(0).Value.ToString
         If Not id = Nothing Then
             Dim cm As New OleDbCommand
             Dim dta As New OleDbDataAdapter

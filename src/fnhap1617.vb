@@ -345,34 +345,33 @@ Public Class fnhap1617
         Dim idx As String
         Dim chuoilenh As String
         Dim giatri As New List(Of String)
-        ' Cell _sltruong + 2 holds the id, and the generic columns C3 to C(_sltruong+2) come from
-        ' cells 2 to _sltruong+1. For example, with _sltruong = 3, cells 2, 3 and 4 go to C3, C4
-        ' and C5, and cell 5 is the id.
-        idx = (row.Cells(_sltruong + 2).Value).ToString
+        ' The grid shows the table as loaded: cell 0 holds the id, cell 1 dv, cell 2 dl, and each
+        ' cell from 3 on goes to the column of its own name.
+        idx = (row.Cells(0).Value).ToString
         If Not idx = Nothing Then      ''---------------UPDATE
             chuoilenh = "update " & _bang & " set dv=?,dl=?"
             giatri.Add(If(_xdonvi, ""))
-            giatri.Add(row.Cells(1).Value.ToString)
-            For i = 3 To _sltruong + 2
-                chuoilenh = chuoilenh & ",C" & i.ToString & "=?"
-                giatri.Add(row.Cells(i - 1).Value.ToString)
+            giatri.Add(row.Cells(2).Value.ToString)
+            For i = 3 To row.Cells.Count - 1
+                chuoilenh = chuoilenh & "," & dluoi.Columns(i).Name & "=?"
+                giatri.Add(row.Cells(i).Value.ToString)
             Next
             chuoilenh = chuoilenh & " where id = ?"
             giatri.Add(idx)
         Else                           ''------------------ INSERT
             chuoilenh = "insert into " & _bang & "(dv,dl"
-            For i = 3 To _sltruong + 2
-                chuoilenh = chuoilenh & ",C" & i.ToString
+            For i = 3 To row.Cells.Count - 1
+                chuoilenh = chuoilenh & "," & dluoi.Columns(i).Name
             Next
             chuoilenh = chuoilenh & ") values (?,?"
             giatri.Add(If(_xdonvi, ""))
-            giatri.Add(row.Cells(1).Value.ToString)
-            For i = 3 To _sltruong + 2
+            giatri.Add(row.Cells(2).Value.ToString)
+            For i = 3 To row.Cells.Count - 1
                 ' On insert an empty cell is sent as "0".
-                If row.Cells(i - 1).Value.ToString = Nothing Then
+                If row.Cells(i).Value.ToString = Nothing Then
                     idx = "0"
                 Else
-                    idx = row.Cells(i - 1).Value.ToString
+                    idx = row.Cells(i).Value.ToString
                 End If
                 chuoilenh = chuoilenh & ",?"
                 giatri.Add(idx)
@@ -417,7 +416,7 @@ Public Class fnhap1617
         Dim chuoilenh As String
         row = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim ms As String
-        ms = (row.Cells(_sltruong + 2).Value).ToString
+        ms = (row.Cells(0).Value).ToString
         If Not ms = Nothing Then
             'xoa ban ghi vua dc lua chon
             Dim cmd As New OleDb.OleDbCommand

@@ -83,6 +83,8 @@ Public Class nhandulieu
                     MsgBox("Đơn vị " + madv(i1) + " đã nhập rồi!")
                 End Try
             Next
+            ' The summary report sums _sltruong figures, so tonghop's column count is put back.
+            dstruong(kn, bang(1))
             MsgBox("Đã nhận xong dữ liệu!")
         End Using
         kn.Close()
