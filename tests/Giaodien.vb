@@ -64,6 +64,7 @@ Public Module Giaodien
     Public Sub Kichban(mo As Action, ParamArray buoc() As Buoc)
         Dim hang As New Queue(Of Buoc)(buoc)
         Dim het = DateTime.Now.AddSeconds(60)
+        Dim dadong As New HashSet(Of Form)
         Dim loi As ExceptionDispatchInfo = Nothing
         Dim dongho As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler dongho.Tick,
@@ -74,8 +75,9 @@ Public Module Giaodien
                     ThongBao.Add(CStr(hop.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(hop)))
                     hop.Close()
                 ElseIf DateTime.Now > het Then
-                    For Each f In mo_
-                        f.Close()
+                    ' Posted too: closing a form can open another dialog (a field's validation).
+                    For Each f In mo_.Where(Function(x) dadong.Add(x))
+                        f.BeginInvoke(Sub() f.Close())
                     Next
                 ElseIf hang.Count > 0 Then
                     Dim f = mo_.LastOrDefault(Function(x) x.Name = hang.Peek().Ten OrElse x.Text = hang.Peek().Ten)
@@ -101,7 +103,13 @@ Public Module Giaodien
             dongho.Dispose()
         End Try
         If loi IsNot Nothing Then loi.Throw()
-        Assert.True(hang.Count = 0, "Chưa tới bước: " + String.Join(", ", hang.Select(Function(x) x.Ten)))
+        Assert.True(hang.Count = 0, "Chưa tới bước: " + String.Join(", ", hang.Select(Function(x) x.Ten)) + "; thông báo: " + String.Join(" / ", ThongBao))
+    End Sub
+
+    ''' <summary>A click as the user makes it: the button takes the focus first.</summary>
+    Public Sub Bam(nut As Button)
+        nut.Focus()
+        nut.PerformClick()
     End Sub
 
     ''' <summary>Opens the main window and goes through batdau with its shipped values.</summary>

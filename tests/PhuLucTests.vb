@@ -1,0 +1,160 @@
+Public Class PhuLucTests
+
+    ' Fills the entry form's fields for one record.
+    Private Shared Sub Dien(f As Form, dl As String, hoten As String)
+        Dim o = Function(ten As String) f.Controls.Find(ten, True)(0)
+        o("Tdl").Text = dl
+        o("solenh").Text = "12"
+        CType(o("ngaylenh"), DateTimePicker).Value = New Date(2026, 12, 1)
+        o("coquanlenh").Text = "CA Phủ Lý"
+        o("hoten").Text = hoten
+        o("sophechuan").Text = "3"
+        CType(o("ngayphechuan"), DateTimePicker).Value = New Date(2026, 12, 2)
+    End Sub
+
+    <Fact>
+    Public Sub PhuLuc05NhapTimSuaXoa()
+        Chay(Sub()
+                 Khoidong()
+                 Dim thay As New List(Of String)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem5.PerformClick(),
+                     B("fnhap03", Sub(f)
+                                      Dim n = My.Forms.fnhap03
+                                      Assert.True(n.tgiahan.Visible)
+                                      Dien(n, "173", "Lê Văn C")
+                                      n.coquanphechuan.Text = "VKS Phủ Lý"
+                                      n.lydo.Text = "Không đủ căn cứ"
+                                      n.tgiahan.Text = "1"
+                                      Bam(n.Bdongmoi)
+                                      Dien(n, "168", "Phạm Thị D")
+                                      n.tgiahan.Text = "2"
+                                      Bam(n.Bghi)
+                                      Bam(n.first)
+                                      thay.Add(n.hoten.Text + "|" + n.Ltendl.Text + "|" + n.tgiahan.Text + "|" + n.ngaylenh.Text)
+                                      Bam(n.Forward)
+                                      thay.Add(n.hoten.Text + "|" + n.tgiahan.Text)
+                                      n.hoten.Text = "Phạm Thị E"
+                                      Bam(n.Bghi)
+                                      Bam(n.first)
+                                      Bam(n.Bxoa)
+                                      thay.Add(n.hoten.Text)
+                                      Bam(n.Bthoat)
+                                  End Sub))
+                 Assert.Equal({"Lê Văn C|Trộm cắp tài sản|1|01/12/2026", "Phạm Thị D|2", "Phạm Thị E"}, thay)
+                 Dim t = Doc(Tuan, "select dv,dl,hoten,ngaylenh,ngayphechuan,giahanlan,lydo from nv05")
+                 Assert.Equal(1, t.Rows.Count)
+                 Assert.Equal({"35", "168", "Phạm Thị E", "01/12/2026", "02/12/2026", "2", ""}, t.Rows(0).ItemArray.Select(Function(x) x.ToString))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PhuLuc16NhapTimSuaXoa()
+        Chay(Sub()
+                 Khoidong()
+                 Dim thay As New List(Of String)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem8.PerformClick(),
+                     B("fnhap1617", Sub(f)
+                                        Dim n = My.Forms.fnhap1617
+                                        Assert.False(n.lydo.Visible)
+                                        Dien(n, "123", "Đỗ Văn G")
+                                        Bam(n.Bghi)
+                                        Bam(n.Bdongmoi)
+                                        Dien(n, "249", "Vũ Văn H")
+                                        Bam(n.Bghi)
+                                        Bam(n.first)
+                                        thay.Add(n.hoten.Text + "|" + n.Ltendl.Text)
+                                        n.solenh.Text = "99"
+                                        Bam(n.Bghi)
+                                        Bam(n.last)
+                                        Bam(n.Bxoa)
+                                        thay.Add(n.hoten.Text + "|" + n.solenh.Text)
+                                        f.Close()
+                                    End Sub))
+                 Assert.Equal({"Đỗ Văn G|Giết người", "Đỗ Văn G|99"}, thay)
+                 Assert.Equal("Đỗ Văn G|99|123", String.Join("|", Doc(Tuan, "select hoten,solenh,dl from nv16").Rows(0).ItemArray))
+                 Assert.Equal(1, Doc(Tuan, "select * from nv16").Rows.Count)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DieuLuatSaiBiTuChoiVaDeTrongThiTraCuu()
+        Chay(Sub()
+                 Khoidong()
+                 Dim kq As New List(Of String)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem1.PerformClick(),
+                     B("fnhap03", Sub(f)
+                                      My.Forms.fnhap03.Tdl.Text = "555"
+                                      kq.Add(f.ValidateChildren().ToString)
+                                      My.Forms.fnhap03.Tdl.Text = ""
+                                      f.ValidateChildren()
+                                      kq.Add(My.Forms.fnhap03.Tdl.Text + "|" + My.Forms.fnhap03.Ltendl.Text)
+                                      f.Close()
+                                  End Sub),
+                     B("tradl", Sub(f)
+                                    Dim t = My.Forms.tradl
+                                    Assert.Equal(4, t.dluoi.Rows.Count)
+                                    t.dluoi.CurrentCell = t.dluoi.Rows(1).Cells(0)
+                                    t.Bchon.PerformClick()
+                                End Sub))
+                 Assert.Equal({"False", "168|Cướp tài sản"}, kq)
+                 Assert.Equal({"Nhập không đúng điều luật!"}, ThongBao)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DanhSachLocGhiLaiVaXoa()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','173','A','01/12/2026','02/12/2026')",
+                     "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','168','B','01/12/2026','02/12/2026')",
+                     "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','173','C','01/12/2026','02/12/2026')")
+                 Dim dem As New List(Of Integer)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem1.PerformClick(),
+                     B("fnhap03", Sub(f)
+                                      Dim n = My.Forms.fnhap03
+                                      Bam(n.Bshowdata)
+                                      n.dluoi.CurrentCell = n.dluoi.Rows(1).Cells(0)
+                                      n.dluoi.Rows(1).Cells("hoten").Value = "B2"
+                                      Bam(n.Button2)
+                                      n.dluoi.CurrentCell = n.dluoi.Rows(0).Cells(0)
+                                      Bam(n.Button3)
+                                      n.dluoi.CurrentCell = n.dluoi.Rows(1).Cells(0)
+                                      Bam(n.bthungt)
+                                      Assert.Equal("C", n.hoten.Text)
+                                      Bam(n.Bshowdata)
+                                      n.ldong.Text = "173"
+                                      Bam(n.Button1)
+                                      dem.Add(n.dluoi.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                                      f.Close()
+                                  End Sub))
+                 Assert.Equal({1}, dem)
+                 Assert.Equal({"Một bản ghi đã được cập nhật!", "Một bản ghi đã xóa!"}, ThongBao)
+                 Assert.Equal("B2|168,C|173", String.Join(",", Doc(Tuan, "select hoten,dl from nv03 order by id").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString + "|" + r(1).ToString)))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BaoCaoPhuLucHienDieuLuatTheoMau()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into nv03(dv,dl,hoten) values ('35','173','Lê Văn C')", "insert into nv17(dv,dl,hoten,ngaylenh,lydo) values ('35','123','Ngô Văn K','05/12/2026','Bệnh')")
+                 Dim hien As New List(Of String)
+                 Dim bao = Sub(f As Form)
+                               My.Forms.plbaocao.Button1.PerformClick()
+                               hien.Add(My.Forms.plbaocao.ReportViewer1.LocalReport.ReportPath + vbLf + My.Forms.plbaocao.ReportViewer1.Controls(0).Text)
+                               f.Close()
+                           End Sub
+                 Kichban(Sub() My.Forms.Chinh.BáoCáoTổngHợpToolStripMenuItem.PerformClick(), B("plbaocao", bao))
+                 Kichban(Sub() My.Forms.Chinh.TổngHợpBáoCáoToolStripMenuItem6.PerformClick(), B("plbaocao", bao))
+                 Kichban(Sub() My.Forms.Chinh.TổngHợpBáoCáoToolStripMenuItem4.PerformClick(), B("plbaocao", bao))
+                 Assert.StartsWith("C:\tkh19\\jalmetec\pl03.rdlc", hien(0))
+                 Assert.Contains("lenh: Lệnh bắt khẩn cấp", hien(0))
+                 Assert.Contains("35 | 173 | Trộm cắp tài sản |  |  |  | Lê Văn C", hien(0))
+                 Assert.StartsWith("C:\tkh19\\jalmetec\pl1617.rdlc", hien(1))
+                 Assert.Contains("tieude: DANH SÁCH CÁC TRƯỜNG HỢP CHẾT KHI BỊ TẠM GIỮ, TẠM GIAM", hien(1))
+                 Assert.Contains("35 | 123 | Giết người |  | 05/12/2026 |  | Ngô Văn K |  |  |  | Bệnh", hien(1))
+                 Assert.StartsWith("C:\tkh19\\jalmetec\pl03.rdlc", hien(2))
+                 Assert.Contains("masobieu: Mẫu 05/TKLN", hien(2))
+             End Sub)
+    End Sub
+End Class
