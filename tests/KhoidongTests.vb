@@ -46,3 +46,24 @@ Public Class KhoidongTests
              End Sub)
     End Sub
 End Class
+
+Public Class TuanTests
+
+    <Fact>
+    Public Sub KhoiDongLaiCungTuanGiuTepVaCopyRaDeTruyen()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into tonghop(dv,D1) values ('35',6)")
+                 My.Forms.Chinh.Dispose()
+                 My.Forms.batdau.Dispose()
+                 Khoidong()
+                 Assert.Equal(6L, Doc(Tuan, "select D1 from tonghop").Rows(0)(0))
+                 Kichban(Sub() My.Forms.Chinh.NhậnDữLiệuToolStripMenuItem.PerformClick())
+                 Assert.Equal(File.ReadAllBytes(Tuan), File.ReadAllBytes("c:\tkh19\gui\jalmetec09122026.f35"))
+                 File.Delete("c:\tkh19\gui\jalmetec09122026.f35")
+                 Kichban(Sub() My.Forms.Chinh.ThoátToolStripMenuItem.PerformClick())
+                 Assert.True(File.Exists("c:\tkh19\gui\jalmetec09122026.f35"))
+                 Assert.Equal({"Đã thực hiện xong!", "Đã thực hiện xong copy để truyền!"}, ThongBao)
+             End Sub)
+    End Sub
+End Class
