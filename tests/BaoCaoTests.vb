@@ -41,11 +41,7 @@ Public Class BaoCaoTests
                  Dim pdf = "C:\tkh19\baocaokyso\jalmetec0912202635.pdf"
                  Assert.StartsWith("%PDF-1.4", File.ReadAllText(pdf))
                  Assert.Contains("%%EOF", File.ReadAllText(pdf))
-                 For i = 1 To 50
-                     If File.Exists("kyso.log") Then Exit For
-                     Threading.Thread.Sleep(100)
-                 Next
-                 Assert.Equal("kyso " + pdf, File.ReadAllText("kyso.log").Trim())
+                 Assert.Equal("kyso " + pdf, ChoTep("kyso.log").Trim())
              End Sub)
     End Sub
 
@@ -86,11 +82,7 @@ Public Class BaoCaoTests
                  Assert.Equal("Biểu số CT; Kỳ Từ ngày 03/12/2026 đến ngày 09/12/2026", dong(1))
                  Assert.Equal(5, dong.Length)
                  Assert.Contains("Đơn vị: 99  ----   Sai mã đơn vị", dong)
-                 For i = 1 To 50
-                     If File.Exists("notepad.log") Then Exit For
-                     Threading.Thread.Sleep(100)
-                 Next
-                 Assert.StartsWith("notepad.exe C:", File.ReadAllText("notepad.log"))
+                 Assert.StartsWith("notepad.exe C:", ChoTep("notepad.log"))
              End Sub)
     End Sub
 

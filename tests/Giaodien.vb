@@ -117,6 +117,15 @@ Public Module Giaodien
         Kichban(Sub() My.Forms.Chinh.Show(), B("batdau", Sub(f) My.Forms.batdau.Btieptuc.PerformClick()))
     End Sub
 
+    ''' <summary>The text of a file that a started program writes, once it is there.</summary>
+    Public Function ChoTep(tep As String) As String
+        For i = 1 To 50
+            If File.Exists(tep) Then Exit For
+            Thread.Sleep(100)
+        Next
+        Return File.ReadAllText(tep)
+    End Function
+
     Public Function Doc(tep As String, sql As String) As DataTable
         Dim bang As New DataTable
         Using cn As New SqliteConnection("Data Source=" + tep), da As New SqliteDataAdapter(sql, cn)
