@@ -52,12 +52,11 @@ Namespace Global.System.Data.OleDb
 
         Public Function GetSchema(loai As String, dieukien() As String) As DataTable
             Dim kq As New DataTable(loai)
-            kq.Columns.Add("TABLE_NAME")
             kq.Columns.Add("COLUMN_NAME")
             Using lenh As New SqliteCommand("PRAGMA table_info([" + dieukien(2) + "])", Sqlite)
                 Using r = lenh.ExecuteReader()
                     Do While r.Read()
-                        kq.Rows.Add(dieukien(2), r("name").ToString)
+                        kq.Rows.Add(r("name").ToString)
                     Loop
                 End Using
             End Using
