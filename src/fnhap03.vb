@@ -181,7 +181,7 @@ Public Class fnhap03
             cm.Dispose()
             ds.Dispose()
             dta.Dispose()
-            ds.Clear()
+            ds = New DataSet
             dta = New OleDbDataAdapter(msql, con)
             dta.Fill(ds, _bang)
             dta.Dispose()
@@ -206,7 +206,7 @@ Public Class fnhap03
             cm.Dispose()
             ds.Dispose()
             dta.Dispose()
-            ds.Clear()
+            ds = New DataSet
             dta = New OleDbDataAdapter(msql, con)
             dta.Fill(ds, _bang)
             dta.Dispose()
@@ -281,7 +281,7 @@ Public Class fnhap03
             cm.Dispose()
             ds.Dispose()
             dta.Dispose()
-            ds.Clear()
+            ds = New DataSet
             MsgBox("Một bản ghi đã bị xoá!")
             dta = New OleDbDataAdapter(msql, con)
             dta.Fill(ds, _bang)
@@ -311,7 +311,7 @@ Public Class fnhap03
     Private Sub Bthoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bthoat.Click
         If Tid.Text = Nothing Then Call Bghi_Click(sender, e)
         ds.Dispose()
-        ds.Clear()
+        ds = New DataSet
         con.Close()
         Me.Close()
     End Sub
@@ -379,9 +379,10 @@ Public Class fnhap03
             MsgBox("Dữ liệu chưa hợp lệ!")
         End Try
 
-        ds.Clear()
+        ds = New DataSet
         dta = New OleDbDataAdapter(msql, con)
         dta.Fill(ds, _bang)
+        dluoi.DataSource = ds.Tables(_bang)
         con.Close()
         cm.Dispose()
         MsgBox("Một bản ghi đã được cập nhật!")
@@ -419,9 +420,10 @@ Public Class fnhap03
             Catch ex As Exception
                 MsgBox("Dữ liệu chưa hợp lệ!")
             End Try
-            ds.Clear()
+            ds = New DataSet
             dta = New OleDbDataAdapter(msql, con)
             dta.Fill(ds, _bang)
+            dluoi.DataSource = ds.Tables(_bang)
             dta.Dispose()
             con.Close()
             cm.Dispose()

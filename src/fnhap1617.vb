@@ -166,9 +166,9 @@ Public Class fnhap1617
             cmd.Dispose()
             ds.Dispose()
             da.Dispose()
-            ' Fill into a table without a primary key appends rows, so the table is cleared first
-            ' to avoid duplicates after the reload.
-            ds.Clear()
+            ' The reload fills a new DataSet: Fill would append to the old table's rows, and the grid
+            ' then binds a table it has not shown before.
+            ds = New DataSet
             da = New OleDb.OleDbDataAdapter(msql, con)
             da.Fill(ds, _bang)
             da.Dispose()
@@ -199,7 +199,7 @@ Public Class fnhap1617
             cmd.Dispose()
             ds.Dispose()
             da.Dispose()
-            ds.Clear()
+            ds = New DataSet
             da = New OleDb.OleDbDataAdapter(msql, con)
             da.Fill(ds, _bang)
             da.Dispose()
@@ -275,7 +275,7 @@ Public Class fnhap1617
             cmd.Dispose()
             ds.Dispose()
             da.Dispose()
-            ds.Clear()  'doc lai table
+            ds = New DataSet  'doc lai table
             MsgBox("Một bản ghi đã bị xoá!")
             da = New OleDb.OleDbDataAdapter(msql, con) 'doc va hien thi du lieu---------
             da.Fill(ds, _bang)
@@ -311,7 +311,7 @@ Public Class fnhap1617
             Call Bghi_Click(sender, e)
         End If
         ds.Dispose()
-        ds.Clear()
+        ds = New DataSet
         con.Close()
         Me.Close()
     End Sub
@@ -389,9 +389,10 @@ Public Class fnhap1617
         Catch ex As Exception
             MsgBox("Dữ liệu chưa hợp lệ!")
         End Try
-        ds.Clear()  'doc lai table
+        ds = New DataSet  'doc lai table
         da = New OleDb.OleDbDataAdapter(msql, con) 'doc va hien thi du lieu---------
         da.Fill(ds, _bang)
+        dluoi.DataSource = ds.Tables(_bang)
         con.Close()
         cmd.Dispose()
         MsgBox("Một bản ghi đã được cập nhật!")
@@ -431,9 +432,10 @@ Public Class fnhap1617
             Catch ex As Exception
                 MsgBox("Dữ liệu chưa hợp lệ!")
             End Try
-            ds.Clear()  'doc lai table
+            ds = New DataSet  'doc lai table
             da = New OleDb.OleDbDataAdapter(msql, con) 'doc va hien thi du lieu---------
             da.Fill(ds, _bang)
+            dluoi.DataSource = ds.Tables(_bang)
             da.Dispose()
             con.Close()
             cmd.Dispose()

@@ -101,6 +101,24 @@ Public Class PhuLucTests
              End Sub)
     End Sub
 
+    ' The list panel as a user runs it: Ghi lại on a chosen row, then Xóa, each followed by Quay lại,
+    ' which goes to the grid's current row.
+    Private Shared Sub GhiLaiRoiXoa(f As Form, dong As Integer, ten As String, thay As List(Of String))
+        Dim nut = Function(t As String) CType(f.Controls.Find(t, True)(0), Button)
+        Dim dluoi = CType(f.Controls.Find("dluoi", True)(0), DataGridView)
+        Bam(nut("Bshowdata"))
+        dluoi.CurrentCell = dluoi.Rows(dong).Cells(0)
+        dluoi.Rows(dong).Cells("hoten").Value = ten
+        Bam(nut("Button2"))
+        Bam(nut("bthungt"))
+        thay.Add(f.Controls.Find("hoten", True)(0).Text)
+        Bam(nut("Bshowdata"))
+        Bam(nut("Button3"))
+        Bam(nut("bthungt"))
+        thay.Add(f.Controls.Find("hoten", True)(0).Text)
+    End Sub
+
+    ' Then Lọc, and Quay lại from the filtered grid finds the record by its id.
     <Fact>
     Public Sub DanhSachLocGhiLaiVaXoa()
         Chay(Sub()
@@ -108,28 +126,55 @@ Public Class PhuLucTests
                  Ghi(Tuan, "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','173','A','01/12/2026','02/12/2026')",
                      "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','168','B','01/12/2026','02/12/2026')",
                      "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','173','C','01/12/2026','02/12/2026')")
-                 Dim dem As New List(Of Integer)
+                 Dim thay As New List(Of String)
                  Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem1.PerformClick(),
                      B("fnhap03", Sub(f)
                                       Dim n = My.Forms.fnhap03
-                                      Bam(n.Bshowdata)
-                                      n.dluoi.CurrentCell = n.dluoi.Rows(1).Cells(0)
-                                      n.dluoi.Rows(1).Cells("hoten").Value = "B2"
-                                      Bam(n.Button2)
-                                      n.dluoi.CurrentCell = n.dluoi.Rows(0).Cells(0)
-                                      Bam(n.Button3)
-                                      n.dluoi.CurrentCell = n.dluoi.Rows(1).Cells(0)
-                                      Bam(n.bthungt)
-                                      Assert.Equal("C", n.hoten.Text)
+                                      GhiLaiRoiXoa(n, 1, "B2", thay)
                                       Bam(n.Bshowdata)
                                       n.ldong.Text = "173"
                                       Bam(n.Button1)
-                                      dem.Add(n.dluoi.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                                      thay.Add(n.dluoi.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow).ToString)
+                                      Bam(n.bthungt)
+                                      thay.Add(n.hoten.Text)
                                       f.Close()
                                   End Sub))
-                 Assert.Equal({1}, dem)
+                 Assert.Equal({"A", "B2", "1", "C"}, thay)
                  Assert.Equal({"Một bản ghi đã được cập nhật!", "Một bản ghi đã xóa!"}, ThongBao)
                  Assert.Equal("B2|168,C|173", String.Join(",", Doc(Tuan, "select hoten,dl from nv03 order by id").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString + "|" + r(1).ToString)))
+             End Sub)
+    End Sub
+
+    ' fnhap1617's panel on the same path, then after the form's own Xóa and when it is opened again.
+    <Fact>
+    Public Sub PhuLuc16DanhSachGhiLaiXoaVaMoLai()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into nv17(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','123','K','01/12/2026','02/12/2026')",
+                     "insert into nv17(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','249','L','01/12/2026','02/12/2026')",
+                     "insert into nv17(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','123','M','01/12/2026','02/12/2026')")
+                 Dim thay As New List(Of String)
+                 Dim danhsach = Sub(n As fnhap1617)
+                                    Bam(n.Bshowdata)
+                                    thay.Add(n.dluoi.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow).ToString)
+                                    Bam(n.bthungt)
+                                    thay.Add(n.hoten.Text)
+                                End Sub
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem7.PerformClick(),
+                     B("fnhap1617", Sub(f)
+                                        Dim n = My.Forms.fnhap1617
+                                        GhiLaiRoiXoa(n, 2, "M2", thay)
+                                        Bam(n.Bxoa)
+                                        danhsach(n)
+                                        Bam(n.Bthoat)
+                                    End Sub))
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem7.PerformClick(),
+                     B("fnhap1617", Sub(f)
+                                        danhsach(My.Forms.fnhap1617)
+                                        f.Close()
+                                    End Sub))
+                 Assert.Equal({"K", "L", "1", "M2", "1", "M2"}, thay)
+                 Assert.Equal("M2", Doc(Tuan, "select hoten from nv17").Rows(0)(0))
              End Sub)
     End Sub
 
