@@ -7,7 +7,8 @@ Public Class baocao
 
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Call tbaocao()
+        ' A failed sum shows its error; no report is built, and Ký số finds none to sign.
+        If Not tbaocao() Then ReportViewer1.Reset() : Exit Sub
 
         Dim KetNoiAcc As New OleDbConnection
         Dim truyvanAcc As New OleDbCommand
@@ -20,77 +21,76 @@ Public Class baocao
             .ConnectionString = _fchung
             .Open()
         End With
+        Try
+            ' Doubling any "]" keeps _bieu inside the bracketed name, so "01]x" becomes table
+            ' [nen01]]x].
+            strSQL = "select * from [nen" + Replace(_bieu, "]", "]]") + "]"
+            hienthiAcc = New OleDbDataAdapter(strSQL, KetNoiAcc)
+            hienthiAcc.Fill(noidungAcc)
 
-        ' Doubling any "]" keeps _bieu inside the bracketed name, so "01]x" becomes table
-        ' [nen01]]x].
-        strSQL = "select * from [nen" + Replace(_bieu, "]", "]]") + "]"
-        hienthiAcc = New OleDbDataAdapter(strSQL, KetNoiAcc)
-        hienthiAcc.Fill(noidungAcc)
+            ' Reset drops the previous definition and data sources, so a second run starts clean.
+            ReportViewer1.Reset()
+            ReportViewer1.ProcessingMode = ProcessingMode.Local
+            ReportViewer1.LocalReport.DataSources.Clear()
+            Dim ReportParameterCls As ReportParameter
 
-        ' Reset drops the previous definition and data sources, so a second run starts clean.
-        ReportViewer1.Reset()
-        ReportViewer1.ProcessingMode = ProcessingMode.Local
-        ReportViewer1.LocalReport.DataSources.Clear()
-        Dim ReportParameterCls As ReportParameter
+            Dim rptDataSource As New ReportDataSource
+            ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", noidungAcc))
 
-        Dim rptDataSource As New ReportDataSource
-        ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", noidungAcc))
+            ReportViewer1.LocalReport.DataSources.Add(rptDataSource)
 
-        ReportViewer1.LocalReport.DataSources.Add(rptDataSource)
+            ' The report path must be set before SetParameters, because the parameters are checked
+            ' against this report definition.
+            ReportViewer1.LocalReport.ReportPath = _thumuc + "\jalmetec\bcchuan.rdlc"
 
-        ' The report path must be set before SetParameters, because the parameters are checked
-        ' against this report definition.
-        ReportViewer1.LocalReport.ReportPath = _thumuc + "\jalmetec\bcchuan.rdlc"
+            Dim ReportParameterCol As List(Of ReportParameter) = New List(Of ReportParameter)()
 
-        Dim ReportParameterCol As List(Of ReportParameter) = New List(Of ReportParameter)()
+            ReportParameterCls = Nothing
 
-        ReportParameterCls = Nothing
+            ReportParameterCls = New ReportParameter("tieude", _tenbieu)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCls = New ReportParameter("tieude", _tenbieu)
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("coquan", _xcoquan + " " + _xtendonvi)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCls = New ReportParameter("coquan", _xcoquan + " " + _xtendonvi)
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("thoigian", _tgthongke)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCls = New ReportParameter("thoigian", _tgthongke)
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCls = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("nguoilap", _lapbieu)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCls = New ReportParameter("nguoilap", _lapbieu)
-        ReportParameterCol.Add(ReportParameterCls)
-
-        ReportParameterCls = New ReportParameter("lanhdao", _lanhdao)
-        ReportParameterCol.Add(ReportParameterCls)
-
-
-        ReportParameterCls = New ReportParameter("tnguoilap", _tlapbieu)
-        ReportParameterCol.Add(ReportParameterCls)
-
-        ReportParameterCls = New ReportParameter("tlanhdao", _tlanhdao)
-        ReportParameterCol.Add(ReportParameterCls)
-
-        ReportParameterCls = New ReportParameter("ngayky", tngaybc.Text)
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("lanhdao", _lanhdao)
+            ReportParameterCol.Add(ReportParameterCls)
 
 
-        Dim ngaylap As String = "abc"
+            ReportParameterCls = New ReportParameter("tnguoilap", _tlapbieu)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportParameterCol.Add(ReportParameterCls)
+            ReportParameterCls = New ReportParameter("tlanhdao", _tlanhdao)
+            ReportParameterCol.Add(ReportParameterCls)
 
-        ReportViewer1.LocalReport.SetParameters(ReportParameterCol)
-
-        ReportViewer1.RefreshReport()
-
-        ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
-        hienthiAcc.Dispose()
-        noidungAcc.Dispose()
+            ReportParameterCls = New ReportParameter("ngayky", tngaybc.Text)
+            ReportParameterCol.Add(ReportParameterCls)
 
 
-        truyvanAcc.Dispose()
+            Dim ngaylap As String = "abc"
 
-        KetNoiAcc.Close()
+            ReportViewer1.LocalReport.SetParameters(ReportParameterCol)
+
+            ReportViewer1.RefreshReport()
+
+            ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
+            hienthiAcc.Dispose()
+            noidungAcc.Dispose()
+
+
+            truyvanAcc.Dispose()
+        Finally
+            KetNoiAcc.Close()
+        End Try
     End Sub
 
     Private Sub Bthoat_Click(sender As Object, e As EventArgs) Handles bthoat.Click
@@ -134,6 +134,7 @@ Public Class baocao
             ' Rebuilds the report with current data and signing text first, so the PDF matches
             ' what the user sees.
             Button1.PerformClick()
+            If ReportViewer1.LocalReport.ReportPath = Nothing Then Exit Sub
             Dim bytes As Byte()
             Dim Warnings As Microsoft.Reporting.WinForms.Warning()
 

@@ -41,9 +41,12 @@ Public Class batdau
         lenh3.Parameters.AddWithValue("@lanhdao", clanhdao.Text)
         lenh3.Parameters.AddWithValue("@tlanhdao", hotenld.Text)
         lenh3.Parameters.AddWithValue("@bieu", _bieu)
-        lenh3.ExecuteNonQuery()
-        lenh3.Dispose()
-        cndiadanh.Close()
+        Try
+            lenh3.ExecuteNonQuery()
+        Finally
+            lenh3.Dispose()
+            cndiadanh.Close()
+        End Try
         Dsquitac(_fchung, "quitac" & _bieu)
         Me.Close()
 
@@ -55,38 +58,45 @@ Public Class batdau
         Dim Reader3 As OleDbDataReader
         cndiadanh.ConnectionString = _fchung
         cndiadanh.Open()
-        sqld = "SELECT * FROM thongtin"
-        Dim lenh As OleDbCommand = New OleDbCommand(sqld, cndiadanh)
-        Reader3 = lenh.ExecuteReader
-        _slqt = 0
-        If Reader3.Read Then
-            _xcoquan = Reader3("coquan").ToString
-            _xdiadanh = Reader3("diadanh").ToString
-            _xdonvi = Reader3("donvi").ToString
-            _xtendonvi = Reader3("tendonvi").ToString
-            _kyso = Reader3("chukyso").ToString
-        End If
-        sqld = "SELECT * FROM dsbieu where bieu=?"
-        lenh = New OleDbCommand(sqld, cndiadanh)
-        lenh.Parameters.AddWithValue("@bieu", _bieu)
-        Reader3 = lenh.ExecuteReader
-        _slqt = 0
-        If Reader3.Read Then
-            _tenbieu = Reader3("tenbieu").ToString
-            _tungay = Reader3("lanhdao2").ToString.Trim
-            _denngay = Reader3("tlanhdao2").ToString.Trim
-            _lapbieu = Reader3("lapbieu").ToString
-            _tlapbieu = Reader3("tlapbieu").ToString
-            _lanhdao = Reader3("lanhdao").ToString
-            _tlanhdao = Reader3("tlanhdao").ToString
-            _tgthongke = LTrim(Reader3("tgthongke").ToString)
-        Else
-            MsgBox("Không có dữ liệu hệ thống!") : Application.Exit()
-
-        End If
-        lenh.Dispose()
-        Reader3.Dispose()
-        cndiadanh.Close()
+        Try
+            sqld = "SELECT * FROM thongtin"
+            Dim lenh As OleDbCommand = New OleDbCommand(sqld, cndiadanh)
+            Reader3 = lenh.ExecuteReader
+            _slqt = 0
+            If Reader3.Read Then
+                _xcoquan = Reader3("coquan").ToString
+                _xdiadanh = Reader3("diadanh").ToString
+                _xdonvi = Reader3("donvi").ToString
+                _xtendonvi = Reader3("tendonvi").ToString
+                _kyso = Reader3("chukyso").ToString
+            End If
+            ' The first reader and its command are released before the names are used again.
+            Reader3.Dispose()
+            lenh.Dispose()
+            sqld = "SELECT * FROM dsbieu where bieu=?"
+            lenh = New OleDbCommand(sqld, cndiadanh)
+            lenh.Parameters.AddWithValue("@bieu", _bieu)
+            Reader3 = lenh.ExecuteReader
+            _slqt = 0
+            If Reader3.Read Then
+                _tenbieu = Reader3("tenbieu").ToString
+                _tungay = Reader3("lanhdao2").ToString.Trim
+                _denngay = Reader3("tlanhdao2").ToString.Trim
+                _lapbieu = Reader3("lapbieu").ToString
+                _tlapbieu = Reader3("tlapbieu").ToString
+                _lanhdao = Reader3("lanhdao").ToString
+                _tlanhdao = Reader3("tlanhdao").ToString
+                _tgthongke = LTrim(Reader3("tgthongke").ToString)
+            Else
+                ' Exit only ends the message loop, so the method is left here: there are no dates to
+                ' parse below.
+                MsgBox("Không có dữ liệu hệ thống!") : Application.Exit() : Exit Sub
+            End If
+            lenh.Dispose()
+            Reader3.Dispose()
+        Finally
+            cndiadanh.Close()
+        End Try
 
         ' ParseExact throws unless the stored text is exactly dd/MM/yyyy.
         ttungay.Value = DateTime.ParseExact(_tungay, "dd/MM/yyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo)

@@ -81,12 +81,13 @@ Public Class fnhap03
                 MsgBox(ex.Message)
             End Try
         Else
-            ' On an empty table only the text boxes placed directly on the form are cleared. Tid
-            ' sits in GroupBox1 and is not reached.
+            ' On an empty table the text boxes placed directly on the form are cleared, and Tid,
+            ' which sits in GroupBox1, so that the next save inserts.
             Dim c As Control
             For Each c In Me.Controls
                 If TypeOf c Is TextBox Then c.Text = Nothing
             Next
+            Tid.Text = Nothing
         End If
 
     End Sub
@@ -173,21 +174,25 @@ Public Class fnhap03
             If _bang = "nv05" Then sql = sql & ",?"
             sql &= ")"
             con.Open()
-            cm = New OleDbCommand(sql, con)
-            themthamso(cm, _xdonvi, Tdl.Text, solenh.Text, ngaylenh.Text, coquanlenh.Text, hoten.Text, sophechuan.Text, ngayphechuan.Text, coquanphechuan.Text)
-            If Not (_bang = "ln05" Or _bang = "nv18") Then themthamso(cm, lydo.Text)
-            If _bang = "nv05" Then themthamso(cm, tgiahan.Text)
-            cm.ExecuteNonQuery()
-            cm.Dispose()
-            ds.Dispose()
-            dta.Dispose()
-            ds = New DataSet
-            dta = New OleDbDataAdapter(msql, con)
-            dta.Fill(ds, _bang)
-            dta.Dispose()
-            con.Close()
-            ' After the reload the last row of the table is shown.
-            ShowData(ds.Tables(_bang).Rows.Count - 1)
+            Try
+                cm = New OleDbCommand(sql, con)
+                themthamso(cm, _xdonvi, Tdl.Text, solenh.Text, ngaylenh.Text, coquanlenh.Text, hoten.Text, sophechuan.Text, ngayphechuan.Text, coquanphechuan.Text)
+                If Not (_bang = "ln05" Or _bang = "nv18") Then themthamso(cm, lydo.Text)
+                If _bang = "nv05" Then themthamso(cm, tgiahan.Text)
+                cm.ExecuteNonQuery()
+                cm.Dispose()
+                ds.Dispose()
+                dta.Dispose()
+                ds = New DataSet
+                dta = New OleDbDataAdapter(msql, con)
+                dta.Fill(ds, _bang)
+                dta.Dispose()
+            Finally
+                con.Close()
+            End Try
+            ' After the reload the last row of the table is shown, and navigation goes on from it.
+            CurrentRow = ds.Tables(_bang).Rows.Count - 1
+            ShowData(CurrentRow)
         Else
             sql = "update " & _bang & " set dv=?,dl=?"
             sql = sql + ",solenh=?,ngaylenh=?,coquanlenh=?,hoten=?,sophechuan=?"
@@ -196,21 +201,24 @@ Public Class fnhap03
             If _bang = "nv05" Then sql = sql & ",giahanlan=?"
             sql = sql & " where id=?"
             con.Open()
-            cm = New OleDbCommand(sql, con)
-            themthamso(cm, _xdonvi, Tdl.Text, solenh.Text, ngaylenh.Text, coquanlenh.Text, hoten.Text, sophechuan.Text, ngayphechuan.Text, coquanphechuan.Text)
-            If Not (_bang = "ln05" Or _bang = "nv18") Then themthamso(cm, lydo.Text)
-            If _bang = "nv05" Then themthamso(cm, tgiahan.Text)
-            ' The id goes last because "where id=?" is the last placeholder.
-            themthamso(cm, Tid.Text)
-            cm.ExecuteNonQuery()
-            cm.Dispose()
-            ds.Dispose()
-            dta.Dispose()
-            ds = New DataSet
-            dta = New OleDbDataAdapter(msql, con)
-            dta.Fill(ds, _bang)
-            dta.Dispose()
-            con.Close()
+            Try
+                cm = New OleDbCommand(sql, con)
+                themthamso(cm, _xdonvi, Tdl.Text, solenh.Text, ngaylenh.Text, coquanlenh.Text, hoten.Text, sophechuan.Text, ngayphechuan.Text, coquanphechuan.Text)
+                If Not (_bang = "ln05" Or _bang = "nv18") Then themthamso(cm, lydo.Text)
+                If _bang = "nv05" Then themthamso(cm, tgiahan.Text)
+                ' The id goes last because "where id=?" is the last placeholder.
+                themthamso(cm, Tid.Text)
+                cm.ExecuteNonQuery()
+                cm.Dispose()
+                ds.Dispose()
+                dta.Dispose()
+                ds = New DataSet
+                dta = New OleDbDataAdapter(msql, con)
+                dta.Fill(ds, _bang)
+                dta.Dispose()
+            Finally
+                con.Close()
+            End Try
             ShowData(CurrentRow)
         End If
 
@@ -287,7 +295,8 @@ Public Class fnhap03
             dta.Fill(ds, _bang)
             dta.Dispose()
             con.Close()
-            Call ShowData(0)
+            CurrentRow = 0
+            Call ShowData(CurrentRow)
         End If
     End Sub
 
@@ -295,8 +304,9 @@ Public Class fnhap03
     Private Sub Bdongmoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bdongmoi.Click
         Dim c As Control
 
-        ' Unsaved fields are inserted before the form is cleared for a new record.
-        If Tid.Text = Nothing Then Call Bghi_Click(sender, e)
+        ' Unsaved fields are inserted before the form is cleared for a new record; an empty form,
+        ' with no name typed, is not.
+        If Tid.Text = Nothing And hoten.Text <> Nothing Then Call Bghi_Click(sender, e)
         For Each c In Me.Controls
             If TypeOf c Is TextBox Then c.Text = ""
         Next
@@ -309,7 +319,8 @@ Public Class fnhap03
     End Sub
 
     Private Sub Bthoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bthoat.Click
-        If Tid.Text = Nothing Then Call Bghi_Click(sender, e)
+        ' As in Bdongmoi, only a record with a name typed is saved on the way out.
+        If Tid.Text = Nothing And hoten.Text <> Nothing Then Call Bghi_Click(sender, e)
         ds.Dispose()
         ds = New DataSet
         con.Close()
@@ -318,7 +329,8 @@ Public Class fnhap03
 
     Private Sub bthungt_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bthungt.Click
         ' The grid may be filtered, so its row index can differ from the table index. The row is
-        ' matched by the id in cell 0 instead.
+        ' matched by the id in cell 0 instead. A filter that leaves no row keeps the record shown.
+        If dluoi.CurrentRow Is Nothing Then thung.Visible = False : Exit Sub
         Dim dr As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim id As String
         Dim i, j As Integer
@@ -336,6 +348,8 @@ Public Class fnhap03
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim cm As New OleDbCommand
         Dim dta As New OleDbDataAdapter
+        ' A filter that leaves no row leaves nothing to save.
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         Dim dr As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim giatri As New List(Of String)
 
@@ -375,8 +389,9 @@ Public Class fnhap03
             cm = New OleDbCommand(sql, con)
             themthamso(cm, giatri.ToArray())
             cm.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã được cập nhật!")
         Catch ex As Exception
-            MsgBox("Dữ liệu chưa hợp lệ!")
+            MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
         End Try
 
         ds = New DataSet
@@ -385,7 +400,6 @@ Public Class fnhap03
         dluoi.DataSource = ds.Tables(_bang)
         con.Close()
         cm.Dispose()
-        MsgBox("Một bản ghi đã được cập nhật!")
     End Sub
 
 
@@ -403,6 +417,7 @@ Public Class fnhap03
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         Dim dr As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         ' The id is read from cell 0, as Button2 and Quay lại read it.
         Dim id As String = dr.Cells(0).Value.ToString
@@ -417,8 +432,9 @@ Public Class fnhap03
                 cm = New OleDbCommand(sql, con)
                 themthamso(cm, id)
                 cm.ExecuteNonQuery()
+                MsgBox("Một bản ghi đã xóa!")
             Catch ex As Exception
-                MsgBox("Dữ liệu chưa hợp lệ!")
+                MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
             End Try
             ds = New DataSet
             dta = New OleDbDataAdapter(msql, con)
@@ -427,7 +443,6 @@ Public Class fnhap03
             dta.Dispose()
             con.Close()
             cm.Dispose()
-            MsgBox("Một bản ghi đã xóa!")
         End If
 
     End Sub

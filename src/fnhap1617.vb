@@ -44,8 +44,8 @@ Public Class fnhap1617
     '-----------------------------------------------------------------
     Private Sub ShowData(ByVal vitri As Integer)
         Dim dtb As DataTable = ds.Tables(_bang)
-        ' On an empty table every top-level TextBox is cleared. Boxes inside GroupBox1 or thung
-        ' are not reached by this loop.
+        ' On an empty table every top-level TextBox is cleared, and Tid in GroupBox1 too, so that
+        ' the next save inserts. Boxes inside thung are not reached.
         If ds.Tables(_bang).Rows.Count > 0 Then
             Try
                 Tdl.Text = dtb.Rows(vitri).Item("dl").ToString
@@ -75,6 +75,7 @@ Public Class fnhap1617
                     ctl.Text = Nothing
                 End If
             Next
+            Tid.Text = Nothing
         End If
     End Sub
     '----------------------------------------------------------
@@ -160,21 +161,26 @@ Public Class fnhap1617
             chuoilenh = chuoilenh & ")"
             '---------ghi vao co so du lieu
             con.Open()
-            cmd.CommandText = chuoilenh
-            cmd.Connection = con
-            cmd.ExecuteNonQuery()
-            cmd.Dispose()
-            ds.Dispose()
-            da.Dispose()
-            ' The reload fills a new DataSet: Fill would append to the old table's rows, and the grid
-            ' then binds a table it has not shown before.
-            ds = New DataSet
-            da = New OleDb.OleDbDataAdapter(msql, con)
-            da.Fill(ds, _bang)
-            da.Dispose()
-            con.Close()
-            ' Shows the last row, relying on the new record coming last in the reloaded order.
-            ShowData(ds.Tables(_bang).Rows.Count - 1)
+            Try
+                cmd.CommandText = chuoilenh
+                cmd.Connection = con
+                cmd.ExecuteNonQuery()
+                cmd.Dispose()
+                ds.Dispose()
+                da.Dispose()
+                ' The reload fills a new DataSet: Fill would append to the old table's rows, and the
+                ' grid then binds a table it has not shown before.
+                ds = New DataSet
+                da = New OleDb.OleDbDataAdapter(msql, con)
+                da.Fill(ds, _bang)
+                da.Dispose()
+            Finally
+                con.Close()
+            End Try
+            ' Shows the last row, relying on the new record coming last in the reloaded order;
+            ' navigation goes on from it.
+            CurrentRow = ds.Tables(_bang).Rows.Count - 1
+            ShowData(CurrentRow)
         Else       ''------cap nhat lai noi dung vua sua sua
             chuoilenh = "update " & _bang & " set dv=?,dl=?"
             cmd.Parameters.AddWithValue("@dv", If(_xdonvi, ""))
@@ -193,17 +199,20 @@ Public Class fnhap1617
             chuoilenh = chuoilenh & " where id=?"
             cmd.Parameters.AddWithValue("@id", Tid.Text)
             con.Open()
-            cmd.CommandText = chuoilenh
-            cmd.Connection = con
-            cmd.ExecuteNonQuery()
-            cmd.Dispose()
-            ds.Dispose()
-            da.Dispose()
-            ds = New DataSet
-            da = New OleDb.OleDbDataAdapter(msql, con)
-            da.Fill(ds, _bang)
-            da.Dispose()
-            con.Close()
+            Try
+                cmd.CommandText = chuoilenh
+                cmd.Connection = con
+                cmd.ExecuteNonQuery()
+                cmd.Dispose()
+                ds.Dispose()
+                da.Dispose()
+                ds = New DataSet
+                da = New OleDb.OleDbDataAdapter(msql, con)
+                da.Fill(ds, _bang)
+                da.Dispose()
+            Finally
+                con.Close()
+            End Try
             ShowData(CurrentRow)
         End If
     End Sub
@@ -282,14 +291,16 @@ Public Class fnhap1617
             da.Dispose()
             con.Close()
             ' After a delete the view returns to the first record.
-            Call ShowData(0) 'hien thi du lieu
+            CurrentRow = 0
+            Call ShowData(CurrentRow) 'hien thi du lieu
         End If
     End Sub
     '-------------------------------------------------------------------------------
     Private Sub Bdongmoi_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Bdongmoi.Click
         Dim ctl As Windows.Forms.Control
-        ' An entry that has not been saved yet is written before the fields are cleared.
-        If Tid.Text = Nothing Then
+        ' An entry that has not been saved yet is written before the fields are cleared; an empty
+        ' form, with no name typed, is not.
+        If Tid.Text = Nothing And hoten.Text <> Nothing Then
             Call Bghi_Click(sender, e)
         End If
         For Each ctl In Controls
@@ -306,8 +317,8 @@ Public Class fnhap1617
     End Sub
     '-----------------------------------------------------------------------
     Private Sub Bthoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Bthoat.Click
-        ' Same as Bdongmoi: unsaved fields are inserted before the form closes.
-        If Tid.Text = Nothing Then
+        ' Same as Bdongmoi: unsaved fields with a name typed are inserted before the form closes.
+        If Tid.Text = Nothing And hoten.Text <> Nothing Then
             Call Bghi_Click(sender, e)
         End If
         ds.Dispose()
@@ -319,6 +330,8 @@ Public Class fnhap1617
     Private Sub bthungt_Click_1(sender As Object, e As EventArgs) Handles bthungt.Click
         Dim i As Integer
         Dim row As DataGridViewRow
+        ' A filter that leaves no row keeps the record shown.
+        If dluoi.CurrentRow Is Nothing Then thung.Visible = False : Exit Sub
         row = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim str As String
         str = row.Cells(0).Value.ToString
@@ -338,6 +351,8 @@ Public Class fnhap1617
         Dim cmd As New OleDb.OleDbCommand
         Dim da As New OleDb.OleDbDataAdapter
         Dim row As DataGridViewRow
+        ' A filter that leaves no row leaves nothing to save.
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         row = dluoi.Rows(dluoi.CurrentRow.Index)
         con = New OleDb.OleDbConnection(_fdata)
         con.Open()
@@ -386,8 +401,9 @@ Public Class fnhap1617
                 cmd.Parameters.AddWithValue("?", gt)
             Next
             cmd.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã được cập nhật!")
         Catch ex As Exception
-            MsgBox("Dữ liệu chưa hợp lệ!")
+            MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
         End Try
         ds = New DataSet  'doc lai table
         da = New OleDb.OleDbDataAdapter(msql, con) 'doc va hien thi du lieu---------
@@ -395,7 +411,6 @@ Public Class fnhap1617
         dluoi.DataSource = ds.Tables(_bang)
         con.Close()
         cmd.Dispose()
-        MsgBox("Một bản ghi đã được cập nhật!")
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -415,6 +430,7 @@ Public Class fnhap1617
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim row As DataGridViewRow
         Dim chuoilenh As String
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         row = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim ms As String
         ms = (row.Cells(0).Value).ToString
@@ -429,8 +445,9 @@ Public Class fnhap1617
                 cmd = New OleDb.OleDbCommand(chuoilenh, con)
                 cmd.Parameters.AddWithValue("@id", ms)
                 cmd.ExecuteNonQuery()
+                MsgBox("Một bản ghi đã xóa!")
             Catch ex As Exception
-                MsgBox("Dữ liệu chưa hợp lệ!")
+                MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
             End Try
             ds = New DataSet  'doc lai table
             da = New OleDb.OleDbDataAdapter(msql, con) 'doc va hien thi du lieu---------
@@ -439,7 +456,6 @@ Public Class fnhap1617
             da.Dispose()
             con.Close()
             cmd.Dispose()
-            MsgBox("Một bản ghi đã xóa!")
         End If
     End Sub
 

@@ -20,70 +20,73 @@ Public Class khaithac
         Dim adc As OleDbDataAdapter
         Dim laytu As OleDbDataReader
         _bang = "haicap"
-        tbaocao()
+        If Not tbaocao() Then Exit Sub
         xtong.ConnectionString = _fchung
         xtong.Open()
-        mt = New DataTable
-        adc = New OleDbDataAdapter("select * from nen" & _bieu, xtong)
-        adc.Fill(mt)
+        Try
+            mt = New DataTable
+            adc = New OleDbDataAdapter("select * from nen" & _bieu, xtong)
+            adc.Fill(mt)
 
-        With ReportViewer1
-            .Reset()
-            .ProcessingMode = ProcessingMode.Local
-            .LocalReport.DataSources.Clear()
-        End With
-        Dim reportDs2 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
-        ' "DataSet1" must match the dataset name declared in bcchuan.rdlc.
-        ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", mt))
-        ReportViewer1.LocalReport.DataSources.Add(reportDs2)
+            With ReportViewer1
+                .Reset()
+                .ProcessingMode = ProcessingMode.Local
+                .LocalReport.DataSources.Clear()
+            End With
+            Dim reportDs2 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
+            ' "DataSet1" must match the dataset name declared in bcchuan.rdlc.
+            ReportViewer1.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", mt))
+            ReportViewer1.LocalReport.DataSources.Add(reportDs2)
 
-        ReportViewer1.LocalReport.ReportPath = _thumuc + "\b" + _bieu + "\bcchuan.rdlc"
-        Dim rptParameterCollection As List(Of Microsoft.Reporting.WinForms.ReportParameter) = New List(Of Microsoft.Reporting.WinForms.ReportParameter)()
-        Dim rptParameter As Microsoft.Reporting.WinForms.ReportParameter = Nothing
+            ReportViewer1.LocalReport.ReportPath = _thumuc + "\b" + _bieu + "\bcchuan.rdlc"
+            Dim rptParameterCollection As List(Of Microsoft.Reporting.WinForms.ReportParameter) = New List(Of Microsoft.Reporting.WinForms.ReportParameter)()
+            Dim rptParameter As Microsoft.Reporting.WinForms.ReportParameter = Nothing
 
-        rptParameter = New ReportParameter("tieude", _tenbieu)
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("coquan", _xcoquan & " " & _xtendonvi)
-        rptParameterCollection.Add(rptParameter)
-        If xcanam > 0 Then
-            If xtuthang = 13 Then
-                rptParameter = New ReportParameter("thoigian", "6 tháng " + Str(xtunam))
+            rptParameter = New ReportParameter("tieude", _tenbieu)
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("coquan", _xcoquan & " " & _xtendonvi)
+            rptParameterCollection.Add(rptParameter)
+            If xcanam > 0 Then
+                If xtuthang = 13 Then
+                    rptParameter = New ReportParameter("thoigian", "6 tháng " + Str(xtunam))
+                Else
+                    rptParameter = New ReportParameter("thoigian", "12 tháng " + Str(xtunam))
+                End If
+                ' In whole-year mode the heading carries no level text.
+                xcapbc = ""
             Else
-                rptParameter = New ReportParameter("thoigian", "12 tháng " + Str(xtunam))
+                rptParameter = New ReportParameter("thoigian", "Từ tháng " + Ttuthang.Text + "/" + Ttunam.Text + " đến tháng " + Tdenthang.Text + "/" + Tdennam.Text)
             End If
-            ' In whole-year mode the heading carries no level text.
-            xcapbc = ""
-        Else
-            rptParameter = New ReportParameter("thoigian", "Từ tháng " + Ttuthang.Text + "/" + Ttunam.Text + " đến tháng " + Tdenthang.Text + "/" + Tdennam.Text)
-        End If
-        rptParameterCollection.Add(rptParameter)
+            rptParameterCollection.Add(rptParameter)
 
-        rptParameter = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("nguoilap", _lapbieu)
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("lanhdao", _lanhdao)
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("tnguoilap", _tlapbieu)
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("tlanhdao", _tlanhdao)
-        rptParameterCollection.Add(rptParameter)
-        rptParameter = New ReportParameter("ngayky", "")
-        rptParameterCollection.Add(rptParameter)
-        ' A unit heading replaces xcapbc and stays in it on later runs until the form is reloaded.
-        If Tdonvi.Text <> Nothing Then
-            dk = " dv='" & Tdonvi.Text & "'"
-            xcapbc = "Đơn vị " + Tdonvi.Text
-        End If
-        rptParameter = New ReportParameter("capbaocao", xcapbc)
-        rptParameterCollection.Add(rptParameter)
-        ' Every name passed here must be declared as a parameter in the report, or SetParameters
-        ' throws.
-        ReportViewer1.LocalReport.SetParameters(rptParameterCollection)
-        ReportViewer1.RefreshReport()
-        adc.Dispose()
-        lenh.Dispose()
-        xtong.Close()
+            rptParameter = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("nguoilap", _lapbieu)
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("lanhdao", _lanhdao)
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("tnguoilap", _tlapbieu)
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("tlanhdao", _tlanhdao)
+            rptParameterCollection.Add(rptParameter)
+            rptParameter = New ReportParameter("ngayky", "")
+            rptParameterCollection.Add(rptParameter)
+            ' A unit heading replaces xcapbc and stays in it on later runs until the form is reloaded.
+            If Tdonvi.Text <> Nothing Then
+                dk = " dv='" & Tdonvi.Text & "'"
+                xcapbc = "Đơn vị " + Tdonvi.Text
+            End If
+            rptParameter = New ReportParameter("capbaocao", xcapbc)
+            rptParameterCollection.Add(rptParameter)
+            ' Every name passed here must be declared as a parameter in the report, or SetParameters
+            ' throws.
+            ReportViewer1.LocalReport.SetParameters(rptParameterCollection)
+            ReportViewer1.RefreshReport()
+            adc.Dispose()
+            lenh.Dispose()
+        Finally
+            xtong.Close()
+        End Try
     End Sub
     Private Sub Bkhaithac_Click(sender As Object, e As EventArgs) Handles Bkhaithac.Click
         _bang = "haicap"
@@ -136,48 +139,51 @@ Public Class khaithac
         Dim xky As String
         xkq = New OleDbConnection(_fdata)
         xkq.Open()
-        xmdata = ""
-        ' haicap is emptied first so each merge holds only the chosen period.
-        Dim baocao As String = "delete from haicap"
-        lenh = New OleDbCommand(baocao, xkq)
-        lenh.ExecuteNonQuery()
-        ' " True " keeps the WHERE clause valid when no unit is given.
-        dk = " True "
         Try
-            ' The key is dropped so rows from several months with the same key can be inserted.
-            ' The error raised when the index is already gone is ignored.
-            baocao = "DROP INDEX PrimaryKey ON [haicap]"
+            xmdata = ""
+            ' haicap is emptied first so each merge holds only the chosen period.
+            Dim baocao As String = "delete from haicap"
             lenh = New OleDbCommand(baocao, xkq)
             lenh.ExecuteNonQuery()
-        Catch ex As Exception
-        End Try
+            ' " True " keeps the WHERE clause valid when no unit is given.
+            dk = " True "
+            Try
+                ' The key is dropped so rows from several months with the same key can be inserted.
+                ' The error raised when the index is already gone is ignored.
+                baocao = "DROP INDEX PrimaryKey ON [haicap]"
+                lenh = New OleDbCommand(baocao, xkq)
+                lenh.ExecuteNonQuery()
+            Catch ex As Exception
+            End Try
 
-        If Tdonvi.Text <> Nothing Then dk = dk & " and dv=?"
-        q = _thumuc & "data\B" & _bieu
-        For i As Integer = xtunam To xdennam
-            Dim ht, ch As Integer
-            ' The first year starts at xtuthang and the last ends at xdenthang; years in between
-            ' take months 1 to 12. For 11/2019 to 2/2020 the loop visits 11 and 12 of 2019, then 1
-            ' and 2 of 2020.
-            If i = xtunam Then ht = xtuthang Else ht = 1
-            If i = xdennam Then ch = xdenthang Else ch = 12
-            For t As Integer = ht To ch
-                xky = t.ToString + LTrim((i - 2000).ToString)
-                ' The file key is a two-digit month plus a two-digit year: month 3 of 2020 gives
-                ' "0320", and the 6-month code for 2019 gives "1319".
-                If t < 10 Then xky = "0" + LTrim(t.ToString) + LTrim((i - 2000).ToString)
-                ' Months with no file are skipped without notice.
-                If System.IO.File.Exists(q & xky & ".t" + _xdonvi) Then
-                    baocao = "INSERT INTO haicap select * from [tdata] in '" & q & xky & ".t" & _xdonvi & "' where " & dk
-                    lenh = New OleDbCommand(baocao, xkq)
-                    ' The command is rebuilt on each pass, so the parameter for the "?" in dk must
-                    ' be added again each time.
-                    If Tdonvi.Text <> Nothing Then lenh.Parameters.AddWithValue("dv", Tdonvi.Text)
-                    lenh.ExecuteNonQuery()
-                End If
+            If Tdonvi.Text <> Nothing Then dk = dk & " and dv=?"
+            q = _thumuc & "data\B" & _bieu
+            For i As Integer = xtunam To xdennam
+                Dim ht, ch As Integer
+                ' The first year starts at xtuthang and the last ends at xdenthang; years in between
+                ' take months 1 to 12. For 11/2019 to 2/2020 the loop visits 11 and 12 of 2019, then 1
+                ' and 2 of 2020.
+                If i = xtunam Then ht = xtuthang Else ht = 1
+                If i = xdennam Then ch = xdenthang Else ch = 12
+                For t As Integer = ht To ch
+                    xky = t.ToString + LTrim((i - 2000).ToString)
+                    ' The file key is a two-digit month plus a two-digit year: month 3 of 2020 gives
+                    ' "0320", and the 6-month code for 2019 gives "1319".
+                    If t < 10 Then xky = "0" + LTrim(t.ToString) + LTrim((i - 2000).ToString)
+                    ' Months with no file are skipped without notice.
+                    If System.IO.File.Exists(q & xky & ".t" + _xdonvi) Then
+                        baocao = "INSERT INTO haicap select * from [tdata] in '" & q & xky & ".t" & _xdonvi & "' where " & dk
+                        lenh = New OleDbCommand(baocao, xkq)
+                        ' The command is rebuilt on each pass, so the parameter for the "?" in dk must
+                        ' be added again each time.
+                        If Tdonvi.Text <> Nothing Then lenh.Parameters.AddWithValue("dv", Tdonvi.Text)
+                        lenh.ExecuteNonQuery()
+                    End If
+                Next
             Next
-        Next
-        xkq.Close()
+        Finally
+            xkq.Close()
+        End Try
         lenh.Dispose()
 
     End Sub

@@ -16,29 +16,32 @@ Public Class kiemtra
         Dim ds As New DataTable
         cn = New OleDb.OleDbConnection(_fdata)
         cn.Open()
-        da = New OleDb.OleDbDataAdapter("select * from inloi order by dv", cn)
-        da.Fill(ds)
-        Me.ReportViewer1.Reset()
-        ReportViewer1.ProcessingMode = ProcessingMode.Local
-        Me.ReportViewer1.LocalReport.DataSources.Clear()
-        Dim rpds1 As New Microsoft.Reporting.WinForms.ReportDataSource
-        ' The name DataSet1 must match the dataset name declared in inloi.rdlc.
-        Me.ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", ds))
-        ReportViewer1.LocalReport.DataSources.Add(rpds1)
-        ReportViewer1.LocalReport.ReportPath = _thumuc + "\b" + _bieu + "\inloi.rdlc"
-        Dim parameters As New List(Of ReportParameter)
-        Dim p1 As ReportParameter = Nothing
-        p1 = New ReportParameter("kythongke", Chinh.Lky.Text)
-        parameters.Add(p1)
-        p1 = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
-        parameters.Add(p1)
-        ' These parameter names must match the ones defined in the report.
-        ReportViewer1.LocalReport.SetParameters(parameters)
-        Me.ReportViewer1.RefreshReport()
-        da.Dispose()
-        ds.Dispose()
-        cm.Dispose()
-        cn.Close()
+        Try
+            da = New OleDb.OleDbDataAdapter("select * from inloi order by dv", cn)
+            da.Fill(ds)
+            Me.ReportViewer1.Reset()
+            ReportViewer1.ProcessingMode = ProcessingMode.Local
+            Me.ReportViewer1.LocalReport.DataSources.Clear()
+            Dim rpds1 As New Microsoft.Reporting.WinForms.ReportDataSource
+            ' The name DataSet1 must match the dataset name declared in inloi.rdlc.
+            Me.ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", ds))
+            ReportViewer1.LocalReport.DataSources.Add(rpds1)
+            ReportViewer1.LocalReport.ReportPath = _thumuc + "\b" + _bieu + "\inloi.rdlc"
+            Dim parameters As New List(Of ReportParameter)
+            Dim p1 As ReportParameter = Nothing
+            p1 = New ReportParameter("kythongke", Chinh.Lky.Text)
+            parameters.Add(p1)
+            p1 = New ReportParameter("bieuso", "Biểu số " + _bieu + "/2019")
+            parameters.Add(p1)
+            ' These parameter names must match the ones defined in the report.
+            ReportViewer1.LocalReport.SetParameters(parameters)
+            Me.ReportViewer1.RefreshReport()
+            da.Dispose()
+            ds.Dispose()
+            cm.Dispose()
+        Finally
+            cn.Close()
+        End Try
 
         loadluoi()
 
@@ -63,30 +66,35 @@ Public Class kiemtra
         Dim cm As New OleDb.OleDbCommand
         cn = New OleDb.OleDbConnection(_fdata)
         cn.Open()
-        Dim Str As String = "delete from inloi"
-        cm = New OleDb.OleDbCommand(Str, cn)
-        cm.ExecuteNonQuery()
-        ' Unit codes are checked against table dv in chung\chung.mdb under _thumuc, so _thumuc
-        ' must end with a path separator.
-        Str = "INSERT INTO inloi(dv,loi) select dv,'Sai mã đơn vị' as loi from [" + _bang + "] where dv not in (select ma from [" + _thumuc + "chung\chung.mdb].[dv])"
-        cm = New OleDb.OleDbCommand(Str, cn)
-        cm.ExecuteNonQuery()
-        ' Grouping gives one error line per repeated unit code, not one per duplicate row.
-        Str = "INSERT INTO inloi(dv,loi) select dv,'Trùng đơn vị' as loi from [" + _bang + "] group by dv having count(id)>1"
-        cm = New OleDb.OleDbCommand(Str, cn)
-        cm.ExecuteNonQuery()
-
-        ' Each of the first _slqt entries pairs a where condition in _mqt with its message in
-        ' _mdqt, so both arrays need at least _slqt items.
-        For i = 0 To _slqt - 1
-            ' With no column list, the two selected values fill inloi's columns by position, and
-            ' _mqt(i) is used verbatim as a condition on _bang's columns.
-            Str = "INSERT INTO inloi select dv,'" + _mdqt(i) + "' as loi from [" + _bang + "] where " + _mqt(i)
+        Try
+            Dim Str As String = "delete from inloi"
             cm = New OleDb.OleDbCommand(Str, cn)
             cm.ExecuteNonQuery()
-        Next i
-        cm.Dispose()
-        cn.Close()
+            ' Unit codes are checked against table dv in chung\chung.mdb under _thumuc, so _thumuc
+            ' must end with a path separator.
+            Str = "INSERT INTO inloi(dv,loi) select dv,'Sai mã đơn vị' as loi from [" + _bang + "] where dv not in (select ma from [" + _thumuc + "chung\chung.mdb].[dv])"
+            cm = New OleDb.OleDbCommand(Str, cn)
+            cm.ExecuteNonQuery()
+            ' Grouping gives one error line per repeated unit code, not one per duplicate row.
+            Str = "INSERT INTO inloi(dv,loi) select dv,'Trùng đơn vị' as loi from [" + _bang + "] group by dv having count(id)>1"
+            cm = New OleDb.OleDbCommand(Str, cn)
+            cm.ExecuteNonQuery()
+
+            ' Each of the first _slqt entries pairs a where condition in _mqt with its message in
+            ' _mdqt, so both arrays need at least _slqt items.
+            For i = 0 To _slqt - 1
+                ' With no column list, the two selected values fill inloi's columns by position, and
+                ' _mqt(i) is used verbatim as a condition on _bang's columns. The message goes in as
+                ' a parameter, so an apostrophe in it is kept.
+                Str = "INSERT INTO inloi select dv,? as loi from [" + _bang + "] where " + _mqt(i)
+                cm = New OleDb.OleDbCommand(Str, cn)
+                cm.Parameters.AddWithValue("@loi", _mdqt(i))
+                cm.ExecuteNonQuery()
+            Next i
+            cm.Dispose()
+        Finally
+            cn.Close()
+        End Try
 
 
     End Sub
@@ -141,7 +149,7 @@ Public Class kiemtra
 
         da = New OleDb.OleDbDataAdapter(Str, cn)
         da.Fill(ds, _bang)
-        ' With no rows the grid is not rebound and keeps its previous contents.
+        ' With no rows the grid is bound to the empty table, so no deleted row stays in view.
         If ds.Tables(_bang).Rows.Count > 0 Then
             dluoi.DataSource = ds.Tables(_bang)
             dluoi.Columns(0).Frozen = True
@@ -149,7 +157,8 @@ Public Class kiemtra
             dluoi.Columns(_sltruong + 1).DefaultCellStyle.BackColor = Color.AntiqueWhite
             dluoi.Columns(0).DefaultCellStyle.BackColor = Color.AntiqueWhite
             dluoi.ColumnHeadersDefaultCellStyle.BackColor = Color.AntiqueWhite
-
+        Else
+            dluoi.DataSource = ds.Tables(_bang)
         End If
 
         da.Dispose()
@@ -158,7 +167,8 @@ Public Class kiemtra
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-
+        ' Before Kiểm tra fills the grid there is no row to delete.
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         Dim row As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim id As String = row.Cells(_sltruong + 1).Value.ToString
         ' VB treats an empty string as equal to Nothing, so rows without an id are skipped.
@@ -173,13 +183,13 @@ Public Class kiemtra
             cm = New OleDb.OleDbCommand(Str, cn)
             cm.Parameters.AddWithValue("@id", row.Cells(_sltruong + 1).Value)
             cm.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã xóa!")
         Catch ex As Exception
-            MsgBox("Dữ liệu chưa hợp lệ!")
+            MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
         End Try
 
         cn.Close()
         cm.Dispose()
-        MsgBox("Một bản ghi đã xóa!")
 
         loadluoi()
 
@@ -187,6 +197,7 @@ Public Class kiemtra
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim cm As New OleDb.OleDbCommand
+        If dluoi.CurrentRow Is Nothing Then Exit Sub
         Dim row As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim cn As New OleDb.OleDbConnection(_fdata)
         cn.Open()
@@ -226,14 +237,14 @@ Public Class kiemtra
             Next
             If id <> Nothing Then cm.Parameters.AddWithValue("@id", row.Cells(_sltruong + 1).Value)
             cm.ExecuteNonQuery()
+            MsgBox("Một bản ghi đã được cập nhật!")
         Catch ex As Exception
-            MsgBox("Dữ liệu chưa hợp lệ!")
+            MsgBox("Dữ liệu chưa hợp lệ! " + ex.Message)
         End Try
 
 
         cn.Close()
         cm.Dispose()
-        MsgBox("Một bản ghi đã được cập nhật!")
 
         loadluoi()
 

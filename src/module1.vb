@@ -82,11 +82,11 @@ Module Module1
         kq1.Dispose()
         ketnoi.Close()
     End Sub
-    'Tổng hợp giá trị vào bảng mẫu báo cáo
-    Public Sub tbaocao()
+    'Tổng hợp giá trị vào bảng mẫu báo cáo; False khi không tổng hợp được
+    Public Function tbaocao() As Boolean
         Dim kn, kn1 As New OleDbConnection
         Dim c2 As String
-        Dim kq As OleDbDataReader
+        Dim kq As OleDbDataReader = Nothing
         Dim i As Integer
         Dim laylenh As New OleDbCommand
         kn.ConnectionString = _fdata
@@ -100,9 +100,9 @@ Module Module1
         Next i
         c2 = c2 + " from " + _bang
         laylenh = New OleDbCommand(c2, kn)
-        kn1.Open()
-        kq = laylenh.ExecuteReader
         Try
+            kn1.Open()
+            kq = laylenh.ExecuteReader
             ' An aggregate query returns one row even when the table is empty.
             If kq.Read And kq.HasRows Then
                 For i = 1 To _sltruong
@@ -117,15 +117,18 @@ Module Module1
                     laylenh.ExecuteNonQuery()
                 Next i
             End If
+            tbaocao = True
         Catch ex As Exception
-            ' Any failure lands here, and rows already updated stay updated.
-            MsgBox("Chưa nhập dữ liệu")
+            ' The error itself is shown; the caller builds no report on rows left half updated.
+            MsgBox(ex.Message)
+            tbaocao = False
+        Finally
+            If kq IsNot Nothing Then kq.Dispose()
+            kn1.Close()
+            kn.Close()
+            laylenh.Dispose()
         End Try
-        kq.Dispose()
-        kn1.Close()
-        kn.Close()
-        laylenh.Dispose()
-    End Sub
+    End Function
     ' Tra ve gia tri ngy cuoi cung cua thang \gia tri can chon
     Function LastDayOfMonth(ByVal sourceDate As System.DateTime) As Date
         Dim firstDay As New DateTime(sourceDate.Year, sourceDate.Month, 1)

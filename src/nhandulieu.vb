@@ -51,8 +51,13 @@ Public Class nhandulieu
         ' code.
         Dim duongdan As String = (Me.TextBox1.Text) + "jalmetec" + _denngay.Replace("/", "").Trim
         Dim i1, i2, i3 As Integer
+        Dim gd As OleDbTransaction
+        Dim coloi As Boolean = False
         Using kn
-            For i1 = 0 To i
+            For i1 = 0 To i - 1
+                ' A unit's ten tables go in together or not at all: a failure rolls back what was
+                ' already replaced, so the unit keeps the data it had.
+                gd = kn.BeginTransaction()
                 Try
                     If File.Exists(duongdan + ".f" + madv(i1)) Then
                         For i2 = 1 To 10
@@ -63,6 +68,7 @@ Public Class nhandulieu
                             ' again replaces its data.
                             c2 = "delete from " + bang(i2) + " where dv=?"
                             ls = New OleDbCommand(c2, kn)
+                            ls.Transaction = gd
                             ls.Parameters.AddWithValue("?", If(madv(i1), ""))
                             ls.ExecuteNonQuery()
                             ' dv comes from the unit code, not from the file; the other columns
@@ -73,19 +79,21 @@ Public Class nhandulieu
                             Next i3
                             c2 = c2 + " from " + bang(i2) + " in '" + (duongdan + ".f" + madv(i1)).Replace("'", "''") + "'"
                             ls = New OleDbCommand(c2, kn)
+                            ls.Transaction = gd
                             ls.Parameters.AddWithValue("?", If(madv(i1), ""))
                             ls.ExecuteNonQuery()
                         Next
                     End If
+                    gd.Commit()
                 Catch ex As Exception
-                    ' Any failure for a unit shows this message; tables finished before the
-                    ' failure keep their new rows.
-                    MsgBox("Đơn vị " + madv(i1) + " đã nhập rồi!")
+                    gd.Rollback()
+                    coloi = True
+                    MsgBox("Đơn vị " + madv(i1) + " chưa nhận được dữ liệu: " + ex.Message)
                 End Try
             Next
             ' The summary report sums _sltruong figures, so tonghop's column count is put back.
             dstruong(kn, bang(1))
-            MsgBox("Đã nhận xong dữ liệu!")
+            If Not coloi Then MsgBox("Đã nhận xong dữ liệu!")
         End Using
         kn.Close()
         ls.Dispose()

@@ -2,8 +2,9 @@
 ' Mono does not implement. It holds only the members that jalmetec calls and does the work in
 ' SQLite through Mono.Data.Sqlite: the .mdb files of this build are SQLite files. It takes the Jet
 ' SQL that the program sends: "?" bound by position, [file].[table] and "table IN 'file'" (ATTACH),
-' First(), INSERT INTO t SELECT ... with no column list (filled by the names the SELECT yields) and
-' SELECT ... INTO [Excel 12.0 Xml;DATABASE=f.xlsx;...].[sheet] (written with MiniExcel).
+' First(), INSERT INTO t SELECT ... with no column list (filled by the names the SELECT yields),
+' SELECT ... INTO [Excel 12.0 Xml;DATABASE=f.xlsx;...].[sheet] (written with MiniExcel) and a
+' local transaction.
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -15,6 +16,7 @@ Namespace Global.System.Data.OleDb
         Friend Sqlite As SqliteConnection
         Friend Tepgan As New Dictionary(Of String, String)
         Friend Docmo As New List(Of OleDbDataReader)
+        Friend Giaodich As OleDbTransaction
         Private sogan As Integer
         Public Property ConnectionString As String
 
@@ -42,6 +44,7 @@ Namespace Global.System.Data.OleDb
                 r.Close()
             Next
             Tepgan.Clear()
+            Giaodich = Nothing
             If Sqlite IsNot Nothing Then Sqlite.Dispose()
             Sqlite = Nothing
         End Sub
@@ -63,6 +66,11 @@ Namespace Global.System.Data.OleDb
             Return kq
         End Function
 
+        Public Function BeginTransaction() As OleDbTransaction
+            Giaodich = New OleDbTransaction(Me)
+            Return Giaodich
+        End Function
+
         ' Attaches another file once per connection, failing as Jet does when it is missing.
         Friend Function Gan(tep As String) As String
             If Not Tepgan.ContainsKey(tep) Then
@@ -79,13 +87,43 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' Detaches what was attached since, so a long run of files stays under SQLite's limit.
+        ' SQLite detaches nothing inside a transaction: that waits for its end.
         Friend Sub Thao(giu As List(Of String))
+            If Giaodich IsNot Nothing Then Return
             For Each tep In Tepgan.Keys.Except(giu).ToList()
                 Using lenh As New SqliteCommand("DETACH DATABASE " + Tepgan(tep), Sqlite)
                     lenh.ExecuteNonQuery()
                 End Using
                 Tepgan.Remove(tep)
             Next
+        End Sub
+    End Class
+
+    ' Jet's local transaction, as SQLite's on the same connection.
+    Public Class OleDbTransaction
+        Private ketnoi As OleDbConnection
+
+        Friend Sub New(con As OleDbConnection)
+            ketnoi = con
+            Chay("BEGIN")
+        End Sub
+
+        Public Sub Commit()
+            Chay("COMMIT")
+        End Sub
+
+        Public Sub Rollback()
+            Chay("ROLLBACK")
+        End Sub
+
+        Private Sub Chay(sql As String)
+            Using lenh As New SqliteCommand(sql, ketnoi.Sqlite)
+                lenh.ExecuteNonQuery()
+            End Using
+            If sql <> "BEGIN" Then
+                ketnoi.Giaodich = Nothing
+                ketnoi.Thao(New List(Of String))
+            End If
         End Sub
     End Class
 
@@ -100,6 +138,7 @@ Namespace Global.System.Data.OleDb
         Implements IDisposable
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New()

@@ -29,6 +29,27 @@ Public Class BaoCaoTests
     End Sub
 
     <Fact>
+    Public Sub TongHopLoiThiBaoLoiVaKhongLapBaoCao()
+        Chay(Sub()
+                 Ghi(Chung, "update thongtin set chukyso='" + Path.Combine(Goc, "stubs", "kyso") + "'")
+                 Khoidong()
+                 Ghi(Chung, "alter table nenCT rename to nenCTcu")
+                 Dim hien As String = Nothing
+                 Kichban(Sub() My.Forms.Chinh.TổngHợpBáoCáoToolStripMenuItem.PerformClick(),
+                     B("baocao", Sub(f)
+                                     My.Forms.baocao.Button1.PerformClick()
+                                     hien = Baocao(My.Forms.baocao.ReportViewer1)
+                                     My.Forms.baocao.Button2.PerformClick()
+                                     f.Close()
+                                 End Sub))
+                 Assert.Equal(2, ThongBao.Count)
+                 Assert.All(ThongBao, Sub(t) Assert.Contains("nenCT", t))
+                 Assert.Equal("", hien)
+                 Assert.False(File.Exists("C:\tkh19\baocaokyso\jalmetec0912202635.pdf"))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KySoGhiPdfVaGoiChuongTrinhKySo()
         Chay(Sub()
                  Ghi(Chung, "update thongtin set chukyso='" + Path.Combine(Goc, "stubs", "kyso") + "'")
@@ -94,6 +115,9 @@ Public Class BaoCaoTests
                  Kichban(Sub() My.Forms.Chinh.KiểmTraDữLiệuToolStripMenuItem.PerformClick(),
                      B("kiemtra", Sub(f)
                                       Dim k = My.Forms.kiemtra
+                                      ' Xóa and Ghi lại before Kiểm tra has filled the grid do nothing.
+                                      k.Button4.PerformClick()
+                                      k.Button3.PerformClick()
                                       k.Button5.PerformClick()
                                       k.dluoi.CurrentCell = k.dluoi.Rows(0).Cells(1)
                                       k.dluoi.Rows(0).Cells(1).Value = 9

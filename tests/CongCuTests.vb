@@ -38,6 +38,29 @@ Public Class CongCuTests
              End Sub)
     End Sub
 
+    ' A unit whose file lacks a table: its error is shown, it keeps the data it had, and the run does
+    ' not end as a success; the other unit goes in.
+    <Fact>
+    Public Sub NhanDuLieuTepThieuBangThiDonViGiuDuLieuCu()
+        Chay(Sub()
+                 Khoidong()
+                 TepDonVi("3501", 1)
+                 TepDonVi("3502", 2)
+                 Ghi("c:\tkh19\gui\jalmetec09122026.f3502", "drop table nv18")
+                 Ghi(Tuan, "insert into tonghop(dv,D42) values ('3502',7)", "insert into nv03(dv,hoten) values ('3502','Cũ')")
+                 Kichban(Sub() My.Forms.Chinh.NhậnDữLiệuToolStripMenuItem1.PerformClick(),
+                     B("nhandulieu", Sub(f)
+                                         My.Forms.nhandulieu.TextBox1.Text = "c:\tkh19\gui"
+                                         My.Forms.nhandulieu.Bthuchien.PerformClick()
+                                         f.Close()
+                                     End Sub))
+                 Assert.StartsWith("Đơn vị 3502 chưa nhận được dữ liệu: ", Assert.Single(ThongBao))
+                 Assert.Contains("nv18", ThongBao(0))
+                 Assert.Equal("3501:42,3502:7", String.Join(",", Doc(Tuan, "select dv,D42 from tonghop order by dv").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString + ":" + r(1).ToString)))
+                 Assert.Equal("3501|Người 3501,3502|Cũ", String.Join(",", Doc(Tuan, "select dv,hoten from nv03 order by dv").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString + "|" + r(1).ToString)))
+             End Sub)
+    End Sub
+
     ' A month's file of the period store, as khaithac reads it.
     Private Shared Sub TepThang(thang As String, ParamArray dong() As String)
         Dim tep = "C:\tkh19\data\BCT" + thang + ".t35"

@@ -76,6 +76,65 @@ Public Class PhuLucTests
              End Sub)
     End Sub
 
+    ' Xóa goes back to the first record and navigation goes on from there; once the table is empty,
+    ' what is typed next is a new record.
+    <Fact>
+    Public Sub PhuLuc03XoaCuoiRoiXoaHetVanNhapDuoc()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','173','A','01/12/2026','02/12/2026')",
+                     "insert into nv03(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','168','B','01/12/2026','02/12/2026')")
+                 Dim thay As New List(Of String)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem1.PerformClick(),
+                     B("fnhap03", Sub(f)
+                                      Dim n = My.Forms.fnhap03
+                                      Bam(n.last)
+                                      Bam(n.Bxoa)
+                                      Bam(n.Forward)
+                                      thay.Add(n.hoten.Text)
+                                      Bam(n.Bxoa)
+                                      Dien(n, "173", "C")
+                                      Bam(n.Bghi)
+                                      f.Close()
+                                  End Sub))
+                 Assert.Equal({"A"}, thay)
+                 Assert.Equal({"Một bản ghi đã bị xoá!", "Bản ghi cuối!", "Một bản ghi đã bị xoá!"}, ThongBao)
+                 Assert.Equal("C", String.Join(",", Doc(Tuan, "select hoten from nv03").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString)))
+             End Sub)
+    End Sub
+
+    ' After Ghi of a new record and after Xóa, < and > step from the record shown; Thêm then Thoát
+    ' with nothing typed adds no record. On Mono, closing the form with the law-code box empty
+    ' opens the lookup, which is closed with no choice.
+    <Fact>
+    Public Sub PhuLuc16DiChuyenSauGhiVaXoaThemRoiThoat()
+        Chay(Sub()
+                 Khoidong()
+                 Ghi(Tuan, "insert into nv16(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','123','A','01/12/2026','02/12/2026')",
+                     "insert into nv16(dv,dl,hoten,ngaylenh,ngayphechuan) values ('35','249','B','01/12/2026','02/12/2026')")
+                 Dim thay As New List(Of String)
+                 Kichban(Sub() My.Forms.Chinh.CậpNhậtDữLiệuToolStripMenuItem8.PerformClick(),
+                     B("fnhap1617", Sub(f)
+                                        Dim n = My.Forms.fnhap1617
+                                        Bam(n.Bdongmoi)
+                                        Dien(n, "123", "C")
+                                        Bam(n.Bghi)
+                                        Bam(n.Previous)
+                                        thay.Add(n.hoten.Text)
+                                        Bam(n.last)
+                                        Bam(n.Bxoa)
+                                        Bam(n.Forward)
+                                        thay.Add(n.hoten.Text)
+                                        Bam(n.Bdongmoi)
+                                        Bam(n.Bthoat)
+                                    End Sub),
+                     B("tradl", Sub(f) f.Close()))
+                 Assert.Equal({"B", "B"}, thay)
+                 Assert.Equal({"Một bản ghi đã bị xoá!"}, ThongBao)
+                 Assert.Equal("A,B", String.Join(",", Doc(Tuan, "select hoten from nv16 order by id").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString)))
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub DieuLuatSaiBiTuChoiVaDeTrongThiTraCuu()
         Chay(Sub()
@@ -137,9 +196,15 @@ Public Class PhuLucTests
                                       thay.Add(n.dluoi.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow).ToString)
                                       Bam(n.bthungt)
                                       thay.Add(n.hoten.Text)
+                                      ' A filter that leaves no row: Quay lại keeps the record.
+                                      Bam(n.Bshowdata)
+                                      n.ldong.Text = "999"
+                                      Bam(n.Button1)
+                                      Bam(n.bthungt)
+                                      thay.Add(n.hoten.Text + "|" + n.thung.Visible.ToString)
                                       f.Close()
                                   End Sub))
-                 Assert.Equal({"A", "B2", "1", "C"}, thay)
+                 Assert.Equal({"A", "B2", "1", "C", "C|False"}, thay)
                  Assert.Equal({"Một bản ghi đã được cập nhật!", "Một bản ghi đã xóa!"}, ThongBao)
                  Assert.Equal("B2|168,C|173", String.Join(",", Doc(Tuan, "select hoten,dl from nv03 order by id").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString + "|" + r(1).ToString)))
              End Sub)
