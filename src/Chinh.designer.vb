@@ -25,9 +25,9 @@ Partial Class Chinh
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.CấpTỉnhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CậpNhậtDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.KiểmTraDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SửaDữLiệuTừngBảnGhiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DanhSáchCácPhụLụcToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtKhẩnCấpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -43,7 +43,7 @@ Partial Class Chinh
         Me.CậpNhậtDữLiệuToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.DanhSáchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CậpNhậtDữLiệuToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhTạmGiam05LNToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -53,17 +53,17 @@ Partial Class Chinh
         Me.DanhSáchCácTrườngHợpBỏTrốnKhiBịTạmGiữTạmGiamToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CậpNhậtDữLiệuToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CậpNhậtDữLiệuToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
         Me.DanhSáchCácTrườngHợpVKSTrảTựDoTheoK1Đ28LuậtTCVKSNDKhiBịTạmGiữTạmGiam18TKNVToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CậpNhậtDữLliệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TổngHợpBáoCáoToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
         Me.HệThốngToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.NhậnDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyDữLiệuRaĐểTruyềnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.SaoLưuDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.NhậnDữLiệuToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NhậnDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.KhaiThácDữLiệuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ThoátToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -86,7 +86,7 @@ Partial Class Chinh
         '
         'CấpTỉnhToolStripMenuItem
         '
-        Me.CấpTỉnhToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem, Me.ToolStripMenuItem2, Me.KiểmTraDữLiệuToolStripMenuItem, Me.ToolStripMenuItem1, Me.TổngHợpBáoCáoToolStripMenuItem})
+        Me.CấpTỉnhToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem, Me.ToolStripSeparator1, Me.KiểmTraDữLiệuToolStripMenuItem, Me.SửaDữLiệuTừngBảnGhiToolStripMenuItem, Me.TổngHợpBáoCáoToolStripMenuItem})
         Me.CấpTỉnhToolStripMenuItem.Name = "CấpTỉnhToolStripMenuItem"
         Me.CấpTỉnhToolStripMenuItem.Size = New System.Drawing.Size(140, 24)
         Me.CấpTỉnhToolStripMenuItem.Text = "Báo cáo tổng hợp"
@@ -97,10 +97,10 @@ Partial Class Chinh
         Me.CậpNhậtDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(248, 26)
         Me.CậpNhậtDữLiệuToolStripMenuItem.Text = "Cập nhật dữ liệu"
         '
-        'ToolStripMenuItem2
+        'ToolStripSeparator1
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(245, 6)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(245, 6)
         '
         'KiểmTraDữLiệuToolStripMenuItem
         '
@@ -108,11 +108,11 @@ Partial Class Chinh
         Me.KiểmTraDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(248, 26)
         Me.KiểmTraDữLiệuToolStripMenuItem.Text = "Kiểm tra dữ liệu"
         '
-        'ToolStripMenuItem1
+        'SửaDữLiệuTừngBảnGhiToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(248, 26)
-        Me.ToolStripMenuItem1.Text = "Sửa dữ liệu từng bản ghi"
+        Me.SửaDữLiệuTừngBảnGhiToolStripMenuItem.Name = "SửaDữLiệuTừngBảnGhiToolStripMenuItem"
+        Me.SửaDữLiệuTừngBảnGhiToolStripMenuItem.Size = New System.Drawing.Size(248, 26)
+        Me.SửaDữLiệuTừngBảnGhiToolStripMenuItem.Text = "Sửa dữ liệu từng bản ghi"
         '
         'TổngHợpBáoCáoToolStripMenuItem
         '
@@ -122,7 +122,7 @@ Partial Class Chinh
         '
         'DanhSáchCácPhụLụcToolStripMenuItem
         '
-        Me.DanhSáchCácPhụLụcToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtKhẩnCấpToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSHuỷBỏQuyếtĐịnhTạmGiữToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnQuyếtĐịnhGiaHạnTạmGiữToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSQuyếtĐịnhHuỷBỏBiệnPhápTạmGiam06JALMETECToolStripMenuItem, Me.ToolStripSeparator3, Me.DanhSáchToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhTạmGiam05LNToolStripMenuItem, Me.ToolStripSeparator4, Me.DanhSáchCácTrườngHợpBỏTrốnKhiBịTạmGiữTạmGiamToolStripMenuItem, Me.ToolStripMenuItem4, Me.DanhSáchCácTrườngHợpVKSTrảTựDoTheoK1Đ28LuậtTCVKSNDKhiBịTạmGiữTạmGiam18TKNVToolStripMenuItem})
+        Me.DanhSáchCácPhụLụcToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtKhẩnCấpToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSHuỷBỏQuyếtĐịnhTạmGiữToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnQuyếtĐịnhGiaHạnTạmGiữToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSQuyếtĐịnhHuỷBỏBiệnPhápTạmGiam06JALMETECToolStripMenuItem, Me.ToolStripSeparator3, Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhTạmGiam05LNToolStripMenuItem, Me.ToolStripSeparator4, Me.DanhSáchCácTrườngHợpBỏTrốnKhiBịTạmGiữTạmGiamToolStripMenuItem, Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem, Me.DanhSáchCácTrườngHợpVKSTrảTựDoTheoK1Đ28LuậtTCVKSNDKhiBịTạmGiữTạmGiam18TKNVToolStripMenuItem})
         Me.DanhSáchCácPhụLụcToolStripMenuItem.Name = "DanhSáchCácPhụLụcToolStripMenuItem"
         Me.DanhSáchCácPhụLụcToolStripMenuItem.Size = New System.Drawing.Size(167, 24)
         Me.DanhSáchCácPhụLụcToolStripMenuItem.Text = "Danh sách các phụ lục"
@@ -209,12 +209,12 @@ Partial Class Chinh
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(783, 6)
         '
-        'DanhSáchToolStripMenuItem
+        'DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem
         '
-        Me.DanhSáchToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem3, Me.TổngHợpBáoCáoToolStripMenuItem1})
-        Me.DanhSáchToolStripMenuItem.Name = "DanhSáchToolStripMenuItem"
-        Me.DanhSáchToolStripMenuItem.Size = New System.Drawing.Size(786, 26)
-        Me.DanhSáchToolStripMenuItem.Text = "5. Danh sách các trường hợp VKS không phê chuẩn lệnh bắt tạm giam (04LN)"
+        Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem3, Me.TổngHợpBáoCáoToolStripMenuItem1})
+        Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem.Name = "DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem"
+        Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem.Size = New System.Drawing.Size(786, 26)
+        Me.DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem.Text = "5. Danh sách các trường hợp VKS không phê chuẩn lệnh bắt tạm giam (04LN)"
         '
         'CậpNhậtDữLiệuToolStripMenuItem3
         '
@@ -271,12 +271,12 @@ Partial Class Chinh
         Me.TổngHợpBáoCáoToolStripMenuItem7.Size = New System.Drawing.Size(206, 26)
         Me.TổngHợpBáoCáoToolStripMenuItem7.Text = "Tổng hợp báo cáo"
         '
-        'ToolStripMenuItem4
+        'DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem7, Me.TổngHợpBáoCáoToolStripMenuItem6})
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(786, 26)
-        Me.ToolStripMenuItem4.Text = "8. Danh sách các trường hợp chết khi bị tạm giữ, tạm giam (17/TKNV)"
+        Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CậpNhậtDữLiệuToolStripMenuItem7, Me.TổngHợpBáoCáoToolStripMenuItem6})
+        Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem.Name = "DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem"
+        Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem.Size = New System.Drawing.Size(786, 26)
+        Me.DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem.Text = "8. Danh sách các trường hợp chết khi bị tạm giữ, tạm giam (17/TKNV)"
         '
         'CậpNhậtDữLiệuToolStripMenuItem7
         '
@@ -313,16 +313,16 @@ Partial Class Chinh
         '
         'HệThốngToolStripMenuItem
         '
-        Me.HệThốngToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NhậnDữLiệuToolStripMenuItem, Me.ToolStripSeparator2, Me.SaoLưuDữLiệuToolStripMenuItem, Me.NhậnDữLiệuToolStripMenuItem1, Me.KhaiThácDữLiệuToolStripMenuItem, Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem})
+        Me.HệThốngToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyDữLiệuRaĐểTruyềnToolStripMenuItem, Me.ToolStripSeparator2, Me.SaoLưuDữLiệuToolStripMenuItem, Me.NhậnDữLiệuToolStripMenuItem, Me.KhaiThácDữLiệuToolStripMenuItem, Me.InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem})
         Me.HệThốngToolStripMenuItem.Name = "HệThốngToolStripMenuItem"
         Me.HệThốngToolStripMenuItem.Size = New System.Drawing.Size(75, 24)
         Me.HệThốngToolStripMenuItem.Text = "Công cụ"
         '
-        'NhậnDữLiệuToolStripMenuItem
+        'CopyDữLiệuRaĐểTruyềnToolStripMenuItem
         '
-        Me.NhậnDữLiệuToolStripMenuItem.Name = "NhậnDữLiệuToolStripMenuItem"
-        Me.NhậnDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
-        Me.NhậnDữLiệuToolStripMenuItem.Text = "Copy dữ liệu ra để truyền"
+        Me.CopyDữLiệuRaĐểTruyềnToolStripMenuItem.Name = "CopyDữLiệuRaĐểTruyềnToolStripMenuItem"
+        Me.CopyDữLiệuRaĐểTruyềnToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
+        Me.CopyDữLiệuRaĐểTruyềnToolStripMenuItem.Text = "Copy dữ liệu ra để truyền"
         '
         'ToolStripSeparator2
         '
@@ -335,11 +335,11 @@ Partial Class Chinh
         Me.SaoLưuDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
         Me.SaoLưuDữLiệuToolStripMenuItem.Text = "Sao lưu dữ liệu"
         '
-        'NhậnDữLiệuToolStripMenuItem1
+        'NhậnDữLiệuToolStripMenuItem
         '
-        Me.NhậnDữLiệuToolStripMenuItem1.Name = "NhậnDữLiệuToolStripMenuItem1"
-        Me.NhậnDữLiệuToolStripMenuItem1.Size = New System.Drawing.Size(313, 26)
-        Me.NhậnDữLiệuToolStripMenuItem1.Text = "Nhận dữ liệu"
+        Me.NhậnDữLiệuToolStripMenuItem.Name = "NhậnDữLiệuToolStripMenuItem"
+        Me.NhậnDữLiệuToolStripMenuItem.Size = New System.Drawing.Size(313, 26)
+        Me.NhậnDữLiệuToolStripMenuItem.Text = "Nhận dữ liệu"
         '
         'KhaiThácDữLiệuToolStripMenuItem
         '
@@ -426,24 +426,24 @@ Partial Class Chinh
     Friend WithEvents KiểmTraDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TổngHợpBáoCáoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HệThốngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ThoátToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tieudebieu As System.Windows.Forms.Label
     Friend WithEvents Lcoquan As System.Windows.Forms.Label
-    Friend WithEvents NhậnDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyDữLiệuRaĐểTruyềnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaoLưuDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NhậnDữLiệuToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NhậnDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents KhaiThácDữLiệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InDanhSáchĐơnVịCóBáoCáoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Lky As System.Windows.Forms.Label
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SửaDữLiệuTừngBảnGhiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácPhụLụcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtKhẩnCấpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácTrườngHợpVKSHuỷBỏQuyếtĐịnhTạmGiữToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnQuyếtĐịnhGiaHạnTạmGiữToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácTrườngHợpVKSQuyếtĐịnhHuỷBỏBiệnPhápTạmGiam06JALMETECToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DanhSáchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhBắtTạmGiam04LNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácTrườngHợpVKSKhôngPhêChuẩnLệnhTạmGiam05LNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CậpNhậtDữLiệuToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BáoCáoTổngHợpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -460,7 +460,7 @@ Partial Class Chinh
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents DanhSáchCácTrườngHợpBỏTrốnKhiBịTạmGiữTạmGiamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DanhSáchCácTrườngHợpChếtKhiBịTạmGiữTạmGiamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DanhSáchCácTrườngHợpVKSTrảTựDoTheoK1Đ28LuậtTCVKSNDKhiBịTạmGiữTạmGiam18TKNVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CậpNhậtDữLliệuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TổngHợpBáoCáoToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem

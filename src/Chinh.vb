@@ -17,13 +17,13 @@ Public Class Chinh
 
     ''' <summary>
     ''' Exiting always copies the current period's data file out for sending first. It builds the
-    ''' same path as NhậnDữLiệuToolStripMenuItem_Click, so the two must be kept in step if the
-    ''' naming changes.
+    ''' same path as CopyDữLiệuRaĐểTruyềnToolStripMenuItem_Click, so the two must be kept in step
+    ''' if the naming changes.
     ''' </summary>
     Private Sub ThoátToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ThoátToolStripMenuItem.Click
         Dim tengoc As String
         ' The file name is "jalmetec" plus the end date with its slashes removed. For example, _denngay
-        ' "dd/mm/yyyy" gives "bctddmmyyyy", and the extension ".f" & _xdonvi is added at the copy
+        ' "dd/mm/yyyy" gives "jalmetecddmmyyyy", and the extension ".f" & _xdonvi is added at the copy
         ' step.
         tengoc = "jalmetec" & _denngay.Replace("/", "").Trim
         If System.IO.Directory.Exists("c:\tkh19\gui\") = False Then
@@ -97,7 +97,7 @@ Public Class Chinh
     ''' <summary>
     ''' Same copy as on exit, but the application stays open afterwards.
     ''' </summary>
-    Private Sub NhậnDữLiệuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NhậnDữLiệuToolStripMenuItem.Click
+    Private Sub CopyDữLiệuRaĐểTruyềnToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyDữLiệuRaĐểTruyềnToolStripMenuItem.Click
         Dim tengoc As String
         tengoc = "jalmetec" & _denngay.Replace("/", "").Trim
         If System.IO.Directory.Exists("c:\tkh19\gui\") = False Then
@@ -115,11 +115,11 @@ Public Class Chinh
         saoluu.ShowDialog()
     End Sub
 
-    Private Sub KhaiThácDữLiệuToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles NhậnDữLiệuToolStripMenuItem1.Click
+    Private Sub NhậnDữLiệuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NhậnDữLiệuToolStripMenuItem.Click
         nhandulieu.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub SửaDữLiệuTừngBảnGhiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SửaDữLiệuTừngBảnGhiToolStripMenuItem.Click
         _bang = "tonghop"
         fsua.ShowDialog()
     End Sub

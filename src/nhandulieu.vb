@@ -47,8 +47,8 @@ Public Class nhandulieu
         kn.Open()
         ' A trailing backslash is needed so the file name can be appended.
         If Strings.Right(Me.TextBox1.Text, 1) <> "\" Then Me.TextBox1.Text = Me.TextBox1.Text + "\"
-        ' A _denngay of "dd/mm/yyyy" gives "bctddmmyyyy"; each unit's file adds ".f" plus its
-        ' code.
+        ' A _denngay of "dd/mm/yyyy" gives "jalmetecddmmyyyy"; each unit's file adds ".f" plus
+        ' its code.
         Dim duongdan As String = (Me.TextBox1.Text) + "jalmetec" + _denngay.Replace("/", "").Trim
         Dim i1, i2, i3 As Integer
         Dim gd As OleDbTransaction

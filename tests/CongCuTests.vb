@@ -17,9 +17,9 @@ Public Class CongCuTests
                  TepDonVi("3501", 1)
                  TepDonVi("3502", 2)
                  Dim c = My.Forms.Chinh
-                 Assert.Contains(c.NhậnDữLiệuToolStripMenuItem1, c.HệThốngToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem))
+                 Assert.Contains(c.NhậnDữLiệuToolStripMenuItem, c.HệThốngToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem))
                  For lan = 1 To 2
-                     Kichban(Sub() c.NhậnDữLiệuToolStripMenuItem1.PerformClick(),
+                     Kichban(Sub() c.NhậnDữLiệuToolStripMenuItem.PerformClick(),
                          B("nhandulieu", Sub(f)
                                              My.Forms.nhandulieu.TextBox1.Text = "c:\tkh19\gui"
                                              My.Forms.nhandulieu.Bthuchien.PerformClick()
@@ -48,7 +48,7 @@ Public Class CongCuTests
                  TepDonVi("3502", 2)
                  Ghi("c:\tkh19\gui\jalmetec09122026.f3502", "drop table nv18")
                  Ghi(Tuan, "insert into tonghop(dv,D42) values ('3502',7)", "insert into nv03(dv,hoten) values ('3502','Cũ')")
-                 Kichban(Sub() My.Forms.Chinh.NhậnDữLiệuToolStripMenuItem1.PerformClick(),
+                 Kichban(Sub() My.Forms.Chinh.NhậnDữLiệuToolStripMenuItem.PerformClick(),
                      B("nhandulieu", Sub(f)
                                          My.Forms.nhandulieu.TextBox1.Text = "c:\tkh19\gui"
                                          My.Forms.nhandulieu.Bthuchien.PerformClick()

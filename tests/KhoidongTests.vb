@@ -58,7 +58,7 @@ Public Class TuanTests
                  My.Forms.batdau.Dispose()
                  Khoidong()
                  Assert.Equal(6L, Doc(Tuan, "select D1 from tonghop").Rows(0)(0))
-                 Kichban(Sub() My.Forms.Chinh.NhậnDữLiệuToolStripMenuItem.PerformClick())
+                 Kichban(Sub() My.Forms.Chinh.CopyDữLiệuRaĐểTruyềnToolStripMenuItem.PerformClick())
                  Assert.Equal(File.ReadAllBytes(Tuan), File.ReadAllBytes("c:\tkh19\gui\jalmetec09122026.f35"))
                  File.Delete("c:\tkh19\gui\jalmetec09122026.f35")
                  Kichban(Sub() My.Forms.Chinh.ThoátToolStripMenuItem.PerformClick())

@@ -37,7 +37,7 @@ Public Class NhapTests
                  Khoidong()
                  Ghi(Tuan, "insert into tonghop(dv,D1) values ('3501',1)", "insert into tonghop(dv,D1) values ('3502',2)")
                  Dim thay As New List(Of String)
-                 Kichban(Sub() My.Forms.Chinh.ToolStripMenuItem1.PerformClick(),
+                 Kichban(Sub() My.Forms.Chinh.SửaDữLiệuTừngBảnGhiToolStripMenuItem.PerformClick(),
                      B("fsua", Sub(f)
                                    Dim s = My.Forms.fsua
                                    thay.Add(s.tendv.Text + "=" + s.dluoi.Rows(0).Cells(2).Value.ToString)
