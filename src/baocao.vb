@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.IO.IsolatedStorage
 Imports System.Data.OleDb
 Imports System.Data
 Imports Microsoft.Reporting.WinForms
@@ -11,7 +10,6 @@ Public Class baocao
         If Not tbaocao() Then ReportViewer1.Reset() : Exit Sub
 
         Dim KetNoiAcc As New OleDbConnection
-        Dim truyvanAcc As New OleDbCommand
         Dim hienthiAcc As OleDbDataAdapter
         Dim noidungAcc As New DataTable
 
@@ -45,8 +43,6 @@ Public Class baocao
 
             Dim ReportParameterCol As List(Of ReportParameter) = New List(Of ReportParameter)()
 
-            ReportParameterCls = Nothing
-
             ReportParameterCls = New ReportParameter("tieude", _tenbieu)
             ReportParameterCol.Add(ReportParameterCls)
 
@@ -76,8 +72,6 @@ Public Class baocao
             ReportParameterCol.Add(ReportParameterCls)
 
 
-            Dim ngaylap As String = "abc"
-
             ReportViewer1.LocalReport.SetParameters(ReportParameterCol)
 
             ReportViewer1.RefreshReport()
@@ -86,8 +80,6 @@ Public Class baocao
             hienthiAcc.Dispose()
             noidungAcc.Dispose()
 
-
-            truyvanAcc.Dispose()
         Finally
             KetNoiAcc.Close()
         End Try
@@ -150,9 +142,8 @@ Public Class baocao
             Dim stream As FileStream = New FileStream(path, FileMode.Create)
             stream.Write(bytes, 0, bytes.Length)
             stream.Close()
-            Dim chayphanmem As New Process
             ' The quotes keep a path containing spaces as a single argument.
-            chayphanmem = Process.Start(_kyso, """" + path + """")
+            Process.Start(_kyso, """" + path + """")
         Else
             MsgBox("Máy tính chưa cài ký số - Đề nghị cài vsignpdf!")
         End If

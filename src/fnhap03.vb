@@ -5,7 +5,6 @@ Public Class fnhap03
     Dim ds As New DataSet
     Dim CurrentRow As Integer
     Dim msql As String
-    Dim bgmoi As Boolean = False
 
     Dim con As New OleDbConnection
 

@@ -2,7 +2,6 @@ Public Class fnhap1617
     Dim ds As New DataSet
     Dim CurrentRow As Integer
     Dim msql As String
-    Dim bgmoi As Boolean = False
     Dim con As New OleDb.OleDbConnection
     '---------------------------------------------------
     Private Sub nhap_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
@@ -414,16 +413,16 @@ Public Class fnhap1617
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim idx As String
+        Dim sfilter As String
         ' Starting with " true " lets each condition be appended with " and "; with ldong empty
         ' the filter keeps every row.
-        idx = " true "
+        sfilter = " true "
         If Not ldong.Text = Nothing Then
             ' Doubling single quotes keeps the typed text inside the string literal of the filter
             ' expression.
-            idx = idx & " and dl='" & ldong.Text.Replace("'", "''") & "'"
+            sfilter = sfilter & " and dl='" & ldong.Text.Replace("'", "''") & "'"
         End If
-        ds.Tables(_bang).DefaultView.RowFilter = idx
+        ds.Tables(_bang).DefaultView.RowFilter = sfilter
         dluoi.Refresh()
     End Sub
 

@@ -10,15 +10,12 @@ Public Class khaithac
     End Sub
     Private Sub Bthuchien_Click(sender As Object, e As EventArgs) Handles Bthuchien.Click
         Dim mt As System.Data.DataTable
-        Dim mf As DataSet
         ' haicap must be refilled before the report reads it.
         congdon()
         thung.Visible = False
         ReportViewer1.Visible = True
         Dim xtong = New OleDb.OleDbConnection
-        Dim lenh = New OleDb.OleDbCommand
         Dim adc As OleDbDataAdapter
-        Dim laytu As OleDbDataReader
         _bang = "haicap"
         If Not tbaocao() Then Exit Sub
         xtong.ConnectionString = _fchung
@@ -83,7 +80,6 @@ Public Class khaithac
             ReportViewer1.LocalReport.SetParameters(rptParameterCollection)
             ReportViewer1.RefreshReport()
             adc.Dispose()
-            lenh.Dispose()
         Finally
             xtong.Close()
         End Try
@@ -100,8 +96,6 @@ Public Class khaithac
     End Sub
 
     Sub congdon()
-        Dim xmdata As String
-        Dim danhsach As System.Data.OleDb.OleDbDataReader
         ' Only xcanam is reset. An empty box leaves its field at the value from the previous run
         ' (zero on the first run, which fails the check below).
         xcanam = 0
@@ -133,25 +127,24 @@ Public Class khaithac
             MsgBox("Xem lại kỳ thống kê!- Kết quả sẽ không chính xác")
             Exit Sub
         End If
-        Dim xkq As OleDbConnection = New OleDbConnection
+        Dim xkq As OleDbConnection
         Dim lenh As New OleDbCommand
         Dim q As String
         Dim xky As String
         xkq = New OleDbConnection(_fdata)
         xkq.Open()
         Try
-            xmdata = ""
             ' haicap is emptied first so each merge holds only the chosen period.
-            Dim baocao As String = "delete from haicap"
-            lenh = New OleDbCommand(baocao, xkq)
+            Dim chuoilenh As String = "delete from haicap"
+            lenh = New OleDbCommand(chuoilenh, xkq)
             lenh.ExecuteNonQuery()
             ' " True " keeps the WHERE clause valid when no unit is given.
             dk = " True "
             Try
                 ' The key is dropped so rows from several months with the same key can be inserted.
                 ' The error raised when the index is already gone is ignored.
-                baocao = "DROP INDEX PrimaryKey ON [haicap]"
-                lenh = New OleDbCommand(baocao, xkq)
+                chuoilenh = "DROP INDEX PrimaryKey ON [haicap]"
+                lenh = New OleDbCommand(chuoilenh, xkq)
                 lenh.ExecuteNonQuery()
             Catch ex As Exception
             End Try
@@ -172,8 +165,8 @@ Public Class khaithac
                     If t < 10 Then xky = "0" + LTrim(t.ToString) + LTrim((i - 2000).ToString)
                     ' Months with no file are skipped without notice.
                     If System.IO.File.Exists(q & xky & ".t" + _xdonvi) Then
-                        baocao = "INSERT INTO haicap select * from [tdata] in '" & q & xky & ".t" & _xdonvi & "' where " & dk
-                        lenh = New OleDbCommand(baocao, xkq)
+                        chuoilenh = "INSERT INTO haicap select * from [tdata] in '" & q & xky & ".t" & _xdonvi & "' where " & dk
+                        lenh = New OleDbCommand(chuoilenh, xkq)
                         ' The command is rebuilt on each pass, so the parameter for the "?" in dk must
                         ' be added again each time.
                         If Tdonvi.Text <> Nothing Then lenh.Parameters.AddWithValue("dv", Tdonvi.Text)
@@ -189,15 +182,12 @@ Public Class khaithac
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        Dim dluoi As OleDb.OleDbDataReader
-        Dim baocao As String
-        Dim xchuoi, taplin As String
-        Dim okeclick As Integer
+        Dim chuoilenh As String
+        Dim xchuoi As String
         Dim xuatexcel As System.Data.OleDb.OleDbConnection
         Dim xkq As System.Data.OleDb.OleDbCommand
         xchuoi = InputBox("Tên file Excel bao gồm cả thư mục", "Chuyển dữ liệu ra File Excel theo đơn vị")
         congdon()
-        xuatexcel = New OleDb.OleDbConnection
         xkq = New OleDb.OleDbCommand
         xuatexcel = New OleDb.OleDbConnection(_fdata)
         xuatexcel.Open()
@@ -207,14 +197,14 @@ Public Class khaithac
             If xchuoi.IndexOfAny(New Char() {"["c, "]"c, ";"c}) >= 0 OrElse xchuoi.IndexOfAny(System.IO.Path.GetInvalidPathChars()) >= 0 Then
                 Throw New ArgumentException("xchuoi")
             End If
-            baocao = "SELECT haicap.dv as [Mã đơn vị],first(dv.noidung) as [Tên đơn vị]"
+            chuoilenh = "SELECT haicap.dv as [Mã đơn vị],first(dv.noidung) as [Tên đơn vị]"
             For i = 1 To _sltruong
-                baocao = baocao + ",sum(haicap.d" + i.ToString + ") as d" + i.ToString
+                chuoilenh = chuoilenh + ",sum(haicap.d" + i.ToString + ") as d" + i.ToString
             Next
             ' SELECT INTO creates sheet "tonghop". ".xlsx" is appended, so the name is entered
             ' without an extension. An existing sheet makes the command fail.
-            baocao = baocao + " INTO [Excel 12.0 Xml;DATABASE=" + xchuoi + ".xlsx;HDR=Yes;].[tonghop] from [haicap] left join [" + _thumuc + "chung\chung.mdb].[dv] on haicap.dv=dv.ma group by haicap.dv"
-            xkq = New OleDb.OleDbCommand(baocao, xuatexcel)
+            chuoilenh = chuoilenh + " INTO [Excel 12.0 Xml;DATABASE=" + xchuoi + ".xlsx;HDR=Yes;].[tonghop] from [haicap] left join [" + _thumuc + "chung\chung.mdb].[dv] on haicap.dv=dv.ma group by haicap.dv"
+            xkq = New OleDb.OleDbCommand(chuoilenh, xuatexcel)
             xkq.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("Tên file không hợp lệ hoặc đã tồn tại!")
@@ -229,23 +219,20 @@ Public Class khaithac
         Dim cnn As OleDbConnection
         Dim da As OleDbDataAdapter
         Dim ds As DataSet
-        Dim tungay, denngay, chuoicv, baocao, ma As String
-        Dim tl As Integer
+        Dim chuoilenh As String
         congdon()
         thung.Visible = True
         ReportViewer1.Visible = False
-        cnn = New OleDb.OleDbConnection
-        da = New OleDb.OleDbDataAdapter
         ds = New DataSet
         cnn = New OleDb.OleDbConnection(_fdata)
         cnn.Open()
-        baocao = "SELECT haicap.dv as [Mã đơn vị],first(dv.noidung) as [Tên đơn vị]"
+        chuoilenh = "SELECT haicap.dv as [Mã đơn vị],first(dv.noidung) as [Tên đơn vị]"
         For i = 1 To _sltruong
-            baocao = baocao + ",sum(haicap.d" + i.ToString + ") as d" + i.ToString
+            chuoilenh = chuoilenh + ",sum(haicap.d" + i.ToString + ") as d" + i.ToString
         Next
         ' The left join keeps units that have no row in dv; their name comes back empty.
-        baocao = baocao + " from [haicap] left join [" + _thumuc + "chung\chung.mdb].[dv] on haicap.dv=dv.ma group by haicap.dv"
-        da = New OleDbDataAdapter(baocao, cnn)
+        chuoilenh = chuoilenh + " from [haicap] left join [" + _thumuc + "chung\chung.mdb].[dv] on haicap.dv=dv.ma group by haicap.dv"
+        da = New OleDbDataAdapter(chuoilenh, cnn)
         da.Fill(ds, "haicap")
         ' With no rows, the grid keeps the table it showed before.
         If ds.Tables("haicap").Rows.Count > 0 Then

@@ -11,7 +11,6 @@ Public Class kiemtra
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         thloi()
         Dim cn As New OleDb.OleDbConnection
-        Dim cm As New OleDb.OleDbCommand
         Dim da As New OleDb.OleDbDataAdapter
         Dim ds As New DataTable
         cn = New OleDb.OleDbConnection(_fdata)
@@ -38,7 +37,6 @@ Public Class kiemtra
             Me.ReportViewer1.RefreshReport()
             da.Dispose()
             ds.Dispose()
-            cm.Dispose()
         Finally
             cn.Close()
         End Try
@@ -201,7 +199,7 @@ Public Class kiemtra
         Dim row As DataGridViewRow = dluoi.Rows(dluoi.CurrentRow.Index)
         Dim cn As New OleDb.OleDbConnection(_fdata)
         cn.Open()
-        Dim Str, arg As String
+        Dim Str As String
 
         Dim id = row.Cells(_sltruong + 1).Value.ToString
 
