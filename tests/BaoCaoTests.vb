@@ -1,6 +1,6 @@
 Public Class BaoCaoTests
 
-    Private Shared Function Baocao(r As Microsoft.Reporting.WinForms.ReportViewer) As String
+    Private Shared Function Hienthi(r As Microsoft.Reporting.WinForms.ReportViewer) As String
         Return r.Controls(0).Text
     End Function
 
@@ -13,7 +13,7 @@ Public Class BaoCaoTests
                  Kichban(Sub() My.Forms.Chinh.TổngHợpBáoCáoToolStripMenuItem.PerformClick(),
                      B("baocao", Sub(f)
                                      My.Forms.baocao.Button1.PerformClick()
-                                     hien = Baocao(My.Forms.baocao.ReportViewer1)
+                                     hien = Hienthi(My.Forms.baocao.ReportViewer1)
                                      f.Close()
                                  End Sub))
                  Dim nen = Doc(Chung, "select madong,solieu from nenCT order by madong")
@@ -38,7 +38,7 @@ Public Class BaoCaoTests
                  Kichban(Sub() My.Forms.Chinh.TổngHợpBáoCáoToolStripMenuItem.PerformClick(),
                      B("baocao", Sub(f)
                                      My.Forms.baocao.Button1.PerformClick()
-                                     hien = Baocao(My.Forms.baocao.ReportViewer1)
+                                     hien = Hienthi(My.Forms.baocao.ReportViewer1)
                                      My.Forms.baocao.Button2.PerformClick()
                                      f.Close()
                                  End Sub))
@@ -91,7 +91,7 @@ Public Class BaoCaoTests
                  Kichban(Sub() My.Forms.Chinh.KiểmTraDữLiệuToolStripMenuItem.PerformClick(),
                      B("kiemtra", Sub(f)
                                       My.Forms.kiemtra.Button5.PerformClick()
-                                      hien = Baocao(My.Forms.kiemtra.ReportViewer1)
+                                      hien = Hienthi(My.Forms.kiemtra.ReportViewer1)
                                       My.Forms.kiemtra.Button1.PerformClick()
                                       f.Close()
                                   End Sub))
